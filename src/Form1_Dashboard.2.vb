@@ -155,6 +155,30 @@ Partial Public Class Form1_Dashboard
     End Sub
 
     Sub ReadPlotPoint(ByVal g As Graphics, ByVal coordinate As Coordinatesystem)
+
+        ' Premium is checked first, so it wins when both sensor flags are set.
+        If flag_PremiumSensors Then
+            LogFileName = Installed_path & "\ZenriFen_samplefile_Premium.log"
+        Else
+            If flag_ExtendedSensors Then
+                LogFileName = Installed_path & "\ZenriFen_samplefile_extended.log"
+            Else
+                LogFileName = Installed_path & "\ZenriFen_samplefile.log"
+            End If
+        End If
+
+        ' flagreadlog is set only after the log file is confirmed to exist.
+        If Not System.IO.File.Exists(LogFileName) Then
+            MsgBox("File does not exist!", MsgBoxStyle.Exclamation, "Error!") : Exit Sub
+        End If
+        flagreadlog = True
+        ReceivePlotData(g, coordinate)
+    End Sub
+
+    ''' <summary>
+    ''' Prepares the wide scope copy on Form2_Scope, then reads into the plot g and that copy.
+    ''' </summary>
+    Sub ReceivePlotData(ByVal g As Graphics, ByVal coordinate As Coordinatesystem)
         Dim pentem As New Pen(Color.Red, 2)
         Dim pen_back As New Pen(Color.Gray, 1)
         Dim pointdraw(2) As Point
@@ -191,23 +215,6 @@ Partial Public Class Form1_Dashboard
             g2.DrawLines(pen_back, pointdraw)
         Next
         myForm.PictureBox1.Image = myBitmap
-
-        ' Premium is checked first, so it wins when both sensor flags are set.
-        If flag_PremiumSensors Then
-            LogFileName = Installed_path & "\ZenriFen_samplefile_Premium.log"
-        Else
-            If flag_ExtendedSensors Then
-                LogFileName = Installed_path & "\ZenriFen_samplefile_extended.log"
-            Else
-                LogFileName = Installed_path & "\ZenriFen_samplefile.log"
-            End If
-        End If
-
-        ' flagreadlog is set only after the log file is confirmed to exist.
-        If Not System.IO.File.Exists(LogFileName) Then
-            MsgBox("File does not exist!", MsgBoxStyle.Exclamation, "Error!") : Exit Sub
-        End If
-        flagreadlog = True
 
         getinitialdata(drawcoordinate, myForm.PictureBox1)
         ' The chart origin is fixed at 50 px and the time axis is stretched to match the tenfold

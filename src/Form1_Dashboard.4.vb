@@ -73,8 +73,8 @@ Partial Public Class Form1_Dashboard
         ' This is the horizontal scale in Xmax units per second. For example, Xmax 500 and
         ' timeReset 10 give 50. A zero or negative timeReset falls back to 1 instead of dividing
         ' by zero.
-        If timeReset > 0 Then
-            ScopeUserPrevious.scx = coordinate.Xmax / timeReset
+        If Sensor.timeReset > 0 Then
+            ScopeUserPrevious.scx = coordinate.Xmax / Sensor.timeReset
         Else
             ScopeUserPrevious.scx = 1
         End If
@@ -84,10 +84,10 @@ Partial Public Class Form1_Dashboard
         y0_prev8 = coordinate8.y0 'Pixels
 
         rnd = New Random()
-        If txtunits = "" Then
-            LabelLCD2.Text = txtparameter
+        If Sensor.txtunits = "" Then
+            LabelLCD2.Text = Sensor.txtparameter
         Else
-            LabelLCD2.Text = txtparameter & " [" & txtunits & "]"
+            LabelLCD2.Text = Sensor.txtparameter & " [" & Sensor.txtunits & "]"
         End If
         LabelLCD2.Visible = False
         Initialize_Gauge()
@@ -136,7 +136,7 @@ Partial Public Class Form1_Dashboard
         time_start = Now()
         time_m = Now()
         ' SelectedBox 0 means no box is selected, so the gauge and plot wait until one is picked.
-        timestep = 0.02
+        Sensor.timestep = 0.02
         SelectedBox = 0
 
         VersionSerial = ""
@@ -194,6 +194,9 @@ Partial Public Class Form1_Dashboard
             Else
                 VersionSerial = "Basic-old"
             End If
+        ElseIf CheckBoxSimulate.Checked Then
+            ' Simulated lines are short Basic lines, so no kit header is awaited.
+            VersionSerial = "Basic-old"
         Else
 
             ' The loop repeats while str1 is empty and exits on the first line that fixes
@@ -464,7 +467,7 @@ Partial Public Class Form1_Dashboard
 
                     SplitMessageX = Mid(SplitMessageX, InStr(SplitMessageX, ",") + 1)
                     flag_zenrifen_connected = True
-                ElseIf VersionSerial = "Basic-old" And num_split2 = 13 Then
+                ElseIf VersionSerial = "Basic-old" And (num_split2 = 13 Or CheckBoxSimulate.Checked) Then
                     SplitMessageX = str1
                     flag_zenrifen_connected = True
 
@@ -498,7 +501,7 @@ Partial Public Class Form1_Dashboard
                         ' row is the elapsed time followed by the remaining fields.
                         Print(LogFilenumber, Mid(SplitMessageX, InStr(SplitMessageX, ",")))
                     End If
-                    Print(LogFilenumber)
+                    PrintLine(LogFilenumber)
 
                 End If
                 SplitMessage = Split(SplitMessageX, ",")
@@ -533,7 +536,7 @@ Partial Public Class Form1_Dashboard
                         LabelSensor10Value.Text = SplitMessage(10)
 
                         ' position must index an existing field of this line.
-                        SingleValue = Val(SplitMessage(position))
+                        SingleValue = Val(SplitMessage(Sensor.position))
                         LabelGage.Text = SingleValue
 
                         If flag_all_gauges Then
@@ -573,7 +576,7 @@ Partial Public Class Form1_Dashboard
                         ' Math.Max keeps it at 0 or more. For example, RadioButton3 alone gives 2,
                         ' so sensor 4 reads SplitMessage(6).
                         graphpointtemp = Math.Max((CShort(-RadioButton2.Checked)) * 1 - (CInt(RadioButton3.Checked)) * 2, 0)
-                        Select Case position
+                        Select Case Sensor.position
                             Case 1
                                 SingleValue = 0
                             Case 2
@@ -686,7 +689,7 @@ Partial Public Class Form1_Dashboard
                         LabelSensor9Value.Text = SplitMessage(9)
                         LabelSensor10Value.Text = SplitMessage(10)
 
-                        SingleValue = Val(SplitMessage(position))
+                        SingleValue = Val(SplitMessage(Sensor.position))
                         LabelGage.Text = SingleValue
                         If flag_all_gauges Then
                             For i = 1 To 10
@@ -756,12 +759,12 @@ Partial Public Class Form1_Dashboard
                                 End If
                                 'check bluetooth when in game mode gives zero values
                                 If Not ((SingleValue = 0 And
-                                        Val(SplitMessage(position)) > graphminmax(position, 1)) * 0.9) Then
+                                        Val(SplitMessage(Sensor.position)) > graphminmax(Sensor.position, 1)) * 0.9) Then
                                     ' The value is replaced unless SingleValue is 0 and the
                                     ' reading is above the row maximum. The Boolean times 0.9
                                     ' gives 0 or -0.9, and Not first rounds that to a Long, so it
                                     ' yields True for 0 and False for -0.9.
-                                    SingleValue = Val(SplitMessage(position))
+                                    SingleValue = Val(SplitMessage(Sensor.position))
                                 End If
                                 LabelGage.Text = SingleValue
 
@@ -969,7 +972,7 @@ Partial Public Class Form1_Dashboard
                         LabelPercentage.Text = Trim(CStr(Math.Round(kolor * 100, 1))) & "%"
 
                         'Graph
-                        ScopeUserPrevious.scy = scy
+                        ScopeUserPrevious.scy = Sensor.scy
 
                         'Update Position X,Y on PictureBox8 even if not visible for Form8
 
@@ -990,7 +993,7 @@ Partial Public Class Form1_Dashboard
                         ' offsety is copied only after the scope point is computed, so the scope
                         ' uses the previous reading's offset and the main plot uses the current
                         ' one.
-                        ScopeUserPrevious.offsety = offsety
+                        ScopeUserPrevious.offsety = Sensor.offsety
 
                         'Retrieving the curent x,y position based on the sensor value
                         x_curr = x0_prev + (TimeSingle - ScopeUserPrevious.offsetx) * ScopeUserPrevious.scx
@@ -1033,8 +1036,8 @@ Partial Public Class Form1_Dashboard
                         ' timeReset, the axes are redrawn and the line restarts at the left. For
                         ' example, timeReset 10 and t = 20.01 move offsetx from 10 to 20. With
                         ' timeReset 0 this holds on every reading.
-                        If TimeSingle >= ScopeUserPrevious.offsetx + timeReset Then
-                            ScopeUserPrevious.offsetx = ScopeUserPrevious.offsetx + timeReset
+                        If TimeSingle >= ScopeUserPrevious.offsetx + Sensor.timeReset Then
+                            ScopeUserPrevious.offsetx = ScopeUserPrevious.offsetx + Sensor.timeReset
                             time_offset = ScopeUserPrevious.offsetx
 
                             Draw_initialize(g, coordinate)

@@ -450,4 +450,56 @@ Partial Public Class Form1_Dashboard
         End If
 
     End Sub
+    Private Sub ButtonReadSerial_Click(sender As Object, e As EventArgs) Handles ButtonReadSerial.Click
+        flagreadlog = False
+        ButtonStopSerial.Enabled = True
+        ButtonReadSerial.Enabled = False
+        ButtonReadFile.Enabled = False
+        cboComPort.Enabled = False
+        ComboBoxBaudRate.Enabled = False
+        CheckBox_savelog.Enabled = False
+        If CheckBox_savelog.Checked Then
+            LogFileName = Installed_path & "ZenriFen_" & Format(Now, "yyyy-MM-dd_HH-mm-ss") & ".log"
+            LogFilenumber = FreeFile()
+            FileOpen(LogFilenumber, LogFileName, OpenMode.Output)
+        End If
+        Dim coordinate As Coordinatesystem
+        Dim g As Graphics = FramePlot(coordinate)
+        ReceivePlotData(g, coordinate)
+    End Sub
+
+    Private Sub ButtonReadFile_Click(sender As Object, e As EventArgs) Handles ButtonReadFile.Click
+        Dim coordinate As Coordinatesystem
+        Dim g As Graphics = FramePlot(coordinate)
+        ReadPlotPoint(g, coordinate)
+        ' ReadPlotPoint returns without reading when the sample file is missing.
+        Form8_Progress.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the progress window and draws the axes of the plot PictureBox2, whose graphics it
+    ''' returns.
+    ''' </summary>
+    Private Function FramePlot(ByRef coordinate As Coordinatesystem) As Graphics
+        Form8_Progress.Show()
+        getinitialdata(coordinate, PictureBox2)
+        FramePlot = PictureBox2.CreateGraphics
+        Draw_initialize(FramePlot, coordinate)
+    End Function
+
+    Private Sub ButtonStopSerial_Click(sender As Object, e As EventArgs) Handles ButtonStopSerial.Click
+        StopDataTransfer()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Form2_Scope.Show()
+    End Sub
+
+    Private Sub PictureBox_i_Click(sender As Object, e As EventArgs) Handles PictureBox_1.Click, PictureBox_2.Click, PictureBox_3.Click, PictureBox_4.Click, PictureBox_5.Click, PictureBox_6.Click, PictureBox_7.Click, PictureBox_8.Click, PictureBox_9.Click, PictureBox_10.Click
+        ' Picking a module by hand switches detection to Manual, as LabelLCD_Click switches it
+        ' back to Auto. The box number follows "PictureBox_" in the name.
+        flagSensorAutomatic = False
+        LabelSensorDetectionMode.Text = "Manual"
+        BoxChangeUpdate(Val(Mid(sender.Name, Len("PictureBox_") + 1)))
+    End Sub
 End Class

@@ -351,6 +351,44 @@ Partial Public Class Form1_Dashboard
         Me.BringToFront()
     End Sub
 
+    ''' <summary>
+    ''' Points Sensor at module box Boxi of the set in use. Box 0 leaves the name empty, which
+    ''' Draw_initialize shows as "Sensor Signal". The y scale is 10 times the factor in TextBox1.
+    ''' </summary>
+    Sub update_sensor(ByVal Boxi As Integer)
+        Sensor.position = Boxi
+        If Boxi = 0 Then
+            Sensor.txtparameter = ""
+        ElseIf flag_PremiumSensors Then
+            Sensor.txtparameter = PremiumSensors_names(Boxi)
+        ElseIf flag_ExtendedSensors Then
+            Sensor.txtparameter = ExtendedSensors_names(Boxi)
+        Else
+            Sensor.txtparameter = BasicSensors_names(Boxi)
+        End If
+        Sensor.scy = 10 * Val(TextBox1.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The last field of a Basic line is the module the kit reports in use. A box from 0 to 10
+    ''' other than the selected one is selected; any other value is left alone.
+    ''' </summary>
+    Sub identifysensor_auto(ByVal SplitMessage() As String)
+        Dim Boxi As Double = Val(SplitMessage(13))
+        If Boxi >= 0 And Boxi <= 10 And Boxi = Int(Boxi) And Boxi <> SelectedBox Then
+            BoxChangeUpdate(Boxi)
+        End If
+    End Sub
+
+    Function UpdateArduinoFirmware(ByVal Version As String) As MsgBoxResult
+        Return MsgBox("The BELLATRO Kit runs Arduino firmware " & Version & ", but this dashboard expects " & BELLATRODashboard.ArduinoFirmware & "." & vbCr & _
+                      "Would you like to open the Arduino code to update the kit?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Arduino Firmware")
+    End Function
+
+    Sub StopDataTransfer()
+        flagStop = True
+    End Sub
+
     Public Sub OpenArduinoFile(Arduino_Filename0 As String)
         Dim Arduino_path As Object
         ' Installed_path is joined directly, so it must end with a path separator. "All" gives
