@@ -1,0 +1,65 @@
+Imports System.IO.Ports
+Imports System.Reflection
+
+Public Class StartTests
+
+    <Fact>
+    Sub StartOpensTheDashboardWithItsModulesAndPorts()
+        Ui.Run(Sub()
+                   Dim app As New Global.ZenriFen.My.MyApplication()
+                   Dim type = GetType(Global.ZenriFen.My.MyApplication)
+                   type.GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
+                   Assert.IsType(Of Form1_Dashboard)(type.GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(app))
+               End Sub)
+        Ui.WithDashboard(Sub(dashboard)
+                             Assert.Equal("BELLATRO Dashboard 1.8", dashboard.Text)
+                             Dim tips = CType(Ui.Field(dashboard, "ToolTip_PictureBoxi"), ToolTip)
+                             Assert.Equal("Module#Ultrasonic", tips.GetToolTip(dashboard.PictureBox_4))
+                             Assert.Equal("Module#Bluetooth", tips.GetToolTip(dashboard.PictureBox_10))
+                             Assert.Equal(SerialPort.GetPortNames(), dashboard.cboComPort.Items.Cast(Of String)())
+                             Assert.Empty(Ui.Boxes)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Sub AboutShowsTheVersionAndFirmware()
+        Ui.WithDashboard(Sub(dashboard)
+                             Ui.Click(dashboard.PictureBox7)
+                             Dim about = Global.ZenriFen.My.MyProject.Forms.Form3_About
+                             Assert.True(about.Visible)
+                             Assert.Equal("Version 1.8 (release 0227)", about.LabelVersion.Text)
+                             Assert.Equal("Arduino firmware 1.8.0227", about.LabelFirmware.Text)
+                             about.ButtonOK.PerformClick()
+                             Assert.True(about.IsDisposed)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Sub PauseHoldsWhileItsBoxIsOpen()
+        Ui.WithDashboard(Sub(dashboard)
+                             dashboard.ButtonPauseSerial.PerformClick()
+                             Assert.Equal({"Paused!: Paused! Press Ok to continue"}, Ui.Boxes)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Sub BaudRateOtherThan9600BringsTheReminder()
+        Ui.WithDashboard(Sub(dashboard)
+                             dashboard.ComboBoxBaudRate.SelectedItem = "19200"
+                             Assert.Single(Ui.Boxes)
+                             Assert.StartsWith("Baud rate updated!", Ui.Boxes(0).Substring(Ui.Boxes(0).IndexOf(": ") + 2))
+                             dashboard.ComboBoxBaudRate.SelectedItem = "9600"
+                             Assert.Single(Ui.Boxes)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Sub QuitThanksTheUser()
+        Ui.WithDashboard(Sub(dashboard)
+                             dashboard.Close()
+                             Assert.Equal({"Quitting ...: Thank you for using the BELLATRO Dashboard!"}, Ui.Boxes)
+                             Assert.True(dashboard.IsDisposed)
+                         End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,129 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs every test on one thread that owns the forms, as the program's own thread does (My.Forms
+''' keeps its default forms a thread), records and answers the message boxes that the forms show,
+''' and gives the tests an installed folder of their own with the Acrobat and Excel stand-ins on
+''' PATH.
+''' </summary>
+Module Ui
+    Public ReadOnly Repo As String = FindRepo()
+    Public ReadOnly Config As String = Path.Combine(Path.GetTempPath(), "zenrifen-tests-" & Process.GetCurrentProcess().Id)
+    Public ReadOnly Installed As String = Path.Combine(Config, "ZenriFen")
+    ''' <summary>Each stand-in adds a line here for every file it is asked to open.</summary>
+    Public ReadOnly Opened As String = Path.Combine(Config, "opened.txt")
+    ''' <summary>"caption: text" of every message box shown since the test began.</summary>
+    Public ReadOnly Boxes As New List(Of String)
+    ''' <summary>The answer to a box by its caption; any other box is answered No (or closed).</summary>
+    Public ReadOnly Answers As New Dictionary(Of String, DialogResult)
+    Private ReadOnly Pending As New List(Of KeyValuePair(Of Func(Of Boolean), Action))
+    Private ReadOnly Answered As New HashSet(Of Form)
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+
+    Sub New()
+        Directory.CreateDirectory(Installed)
+        For Each file In Directory.GetFiles(Path.Combine(Repo, "src", "Installed"))
+            IO.File.Copy(file, Path.Combine(Installed, Path.GetFileName(file)), True)
+        Next
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Config)
+        Environment.SetEnvironmentVariable("ZENRIFEN_OPENED", Opened)
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(Repo, "stubs", "bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim thread As New Thread(AddressOf Serve) With {.IsBackground = True}
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+    End Sub
+
+    Private Function FindRepo() As String
+        Dim folder = Path.GetDirectoryName(GetType(Ui).Assembly.Location)
+        Do Until Directory.Exists(Path.Combine(folder, "stubs"))
+            folder = Path.GetDirectoryName(folder)
+        Loop
+        Return folder
+    End Function
+
+    Private Sub Serve()
+        Dim watcher As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler watcher.Tick, AddressOf Watch
+        watcher.Start()
+        For Each job In Work.GetConsumingEnumerable()
+            job()
+        Next
+    End Sub
+
+    Private Sub Watch(sender As Object, e As EventArgs)
+        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+            If Answered.Add(box) Then
+                Boxes.Add(box.Text & ": " & box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                box.DialogResult = If(Answers.ContainsKey(box.Text), Answers(box.Text), DialogResult.No)
+            End If
+        Next
+        For Each check In Pending.ToList()
+            If check.Key.Invoke() AndAlso Pending.Remove(check) Then check.Value.Invoke()
+        Next
+    End Sub
+
+    ''' <summary>Runs body on the forms' thread and waits for it.</summary>
+    Sub Run(body As Action)
+        Dim done As New ManualResetEventSlim
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ExceptionDispatchInfo.Capture(If(TypeOf ex Is TargetInvocationException, ex.InnerException, ex))
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The forms did not finish.")
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the dashboard as My.Application starts it, with the module-wide state of a fresh start,
+    ''' runs body on it and closes every window afterwards.
+    ''' </summary>
+    Sub WithDashboard(body As Action(Of Form1_Dashboard))
+        Run(Sub()
+                Boxes.Clear()
+                Answers.Clear()
+                Pending.Clear()
+                Picbox_arrow.Clear()
+                flag_ExtendedSensors = False
+                flag_PremiumSensors = False
+                flag_zenrifen_connected = True
+                flagGame = False
+                flag_all_gauges = False
+                Dim dashboard = Global.ZenriFen.My.MyProject.Forms.Form1_Dashboard
+                Try
+                    dashboard.Show()
+                    Application.DoEvents()
+                    body(dashboard)
+                Finally
+                    For Each form In Application.OpenForms.Cast(Of Form)().ToList()
+                        form.Close()
+                    Next
+                    Application.DoEvents()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>Once condition holds, or the seconds are up, action runs while the forms pump messages.</summary>
+    Sub Once(condition As Func(Of Boolean), action As Action, Optional seconds As Integer = 20)
+        Dim deadline = Now.AddSeconds(seconds)
+        Pending.Add(New KeyValuePair(Of Func(Of Boolean), Action)(Function() condition() OrElse Now > deadline, action))
+    End Sub
+
+    Sub Click(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    Function Field(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+End Module
