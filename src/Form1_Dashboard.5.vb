@@ -431,10 +431,6 @@ Partial Public Class Form1_Dashboard
     Private Sub ButtonExtendedSensors_Click(sender As Object, e As EventArgs) Handles ButtonExtendedSensors.Click
 
 
-        ' The If chain below tests the value already inverted here, so each click's result depends
-        ' on both steps together.
-        flag_ExtendedSensors = Not (flag_ExtendedSensors)
-
         '----------------------------------------------------------------------
         'The 10 possible sensors can be displayed
         '----------------------------------------------------------------------
@@ -448,6 +444,7 @@ Partial Public Class Form1_Dashboard
             flag_PremiumSensors = True
 
         End If
+        SwitchBetweenBasicExtended()
 
     End Sub
     Private Sub ButtonReadSerial_Click(sender As Object, e As EventArgs) Handles ButtonReadSerial.Click

@@ -15,6 +15,7 @@ Module Ui
     Public ReadOnly Repo As String = FindRepo()
     Public ReadOnly Config As String = Path.Combine(Path.GetTempPath(), "zenrifen-tests-" & Process.GetCurrentProcess().Id)
     Public ReadOnly Installed As String = Path.Combine(Config, "ZenriFen")
+    Public Const KitPort As String = "/dev/ttyUSB9"
     ''' <summary>Each stand-in adds a line here for every file it is asked to open.</summary>
     Public ReadOnly Opened As String = Path.Combine(Config, "opened.txt")
     ''' <summary>"caption: text" of every message box shown since the test began.</summary>
@@ -119,9 +120,41 @@ Module Ui
         Pending.Add(New KeyValuePair(Of Func(Of Boolean), Action)(Function() condition() OrElse Now > deadline, action))
     End Sub
 
-    Sub Click(control As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    ''' <summary>Pumps the forms' messages until condition holds or the seconds are up.</summary>
+    Sub Pump(condition As Func(Of Boolean), Optional seconds As Integer = 10)
+        Dim deadline = Now.AddSeconds(seconds)
+        Do Until condition() OrElse Now > deadline
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
     End Sub
+
+    ''' <summary>Raises an event of a control the way a user's click or key does.</summary>
+    Sub Raise(control As Control, method As String, args As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
+    End Sub
+
+    Sub Click(control As Control)
+        Raise(control, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Function Sensor(dashboard As Form1_Dashboard) As Form1_Dashboard.MySensor
+        Return Field(dashboard, "Sensor")
+    End Function
+
+    ''' <summary>Starts the kit stand-in writing these lines to KitPort every 20 ms; kill it when done.</summary>
+    Function StartKit(lines As IEnumerable(Of String)) As Process
+        Dim file = Path.Combine(Config, "kit.txt")
+        IO.File.WriteAllLines(file, lines)
+        Dim kit = Process.Start(New ProcessStartInfo("python3", String.Format("""{0}"" ""{1}"" {2} 0.02", Path.Combine(Repo, "stubs", "kit", "kit.py"), file, KitPort)) With {.UseShellExecute = False})
+        Pump(Function() IO.File.Exists(KitPort))
+        Return kit
+    End Function
+
+    ''' <summary>The kit's Basic lines: the Basic sample rows behind the header fields.</summary>
+    Function BasicKitLines() As IEnumerable(Of String)
+        Return IO.File.ReadAllLines(Path.Combine(Installed, "ZenriFen_samplefile.log")).Select(Function(row) "ZenriFen_Basic,1.8.0227," & row)
+    End Function
 
     Function Field(target As Object, name As String) As Object
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
