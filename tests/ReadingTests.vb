@@ -1,0 +1,166 @@
+Public Class ReadingTests
+
+    ''' <summary>Clicks Read, lets the dashboard read until done holds, then clicks Stop.</summary>
+    Private Sub ReadUntil(dashboard As Form1_Dashboard, done As Func(Of Boolean), Optional seconds As Integer = 20)
+        Ui.Once(done, Sub() dashboard.ButtonStopSerial.PerformClick(), seconds)
+        dashboard.ButtonReadSerial.PerformClick()
+    End Sub
+
+    <Fact>
+    Sub ReadingTheKitShowsItsValuesUntilStopped()
+        Dim kit = Ui.StartKit(Ui.BasicKitLines().Take(15))
+        Try
+            Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 ReadUntil(dashboard, Function() dashboard.LabelGage.Text <> "0.0" AndAlso dashboard.LabelPercentage.Text <> "0%")
+                                 Assert.Empty(Ui.Boxes)
+                                 Assert.Equal(4, Ui.Field(dashboard, "SelectedBox"))
+                                 Assert.Equal("Auto", dashboard.LabelSensorDetectionMode.Text)
+                                 Dim fields = dashboard.Label3.Text.Split(","c)
+                                 Assert.Equal(fields(4), dashboard.LabelSensor4Value.Text)
+                                 Assert.Equal(fields(4), dashboard.LabelGage.Text)
+                                 Assert.Equal(fields(9), dashboard.LabelSensor9Value.Text)
+                                 Assert.Equal(Math.Round(Val(fields(4)) / 200 * 100, 1) & "%", dashboard.LabelPercentage.Text)
+                                 Assert.False(DirectCast(Ui.Field(dashboard, "com1"), IO.Ports.SerialPort).IsOpen)
+                                 Assert.True(dashboard.ButtonReadSerial.Enabled)
+                                 Assert.False(dashboard.ButtonStopSerial.Enabled)
+                             End Sub)
+        Finally
+            kit.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub AModuleClickedWhileReadingStaysPickedInManualMode()
+        Dim kit = Ui.StartKit(Ui.BasicKitLines().Take(15))
+        Try
+            Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 Ui.Once(Function() dashboard.Label3.Text <> "", Sub() Ui.Click(dashboard.PictureBox_2))
+                                 Dim readings = 0
+                                 ReadUntil(dashboard, Function()
+                                                          readings += 1
+                                                          Return dashboard.LabelSensorDetectionMode.Text = "Manual" AndAlso readings > 20
+                                                      End Function)
+                                 Assert.Equal(2, Ui.Field(dashboard, "SelectedBox"))
+                                 Assert.Equal("2", dashboard.LabelNumber.Text)
+                             End Sub)
+        Finally
+            kit.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub AnotherFirmwareVersionOrFieldCountAsksToUpdateTheKit()
+        For Each header In {"ZenriFen_Basic,1.7.0001,", "ZenriFen_Basic,1.8.0227,0,"}
+            Dim kit = Ui.StartKit(Ui.BasicKitLines().Take(15).Select(Function(line) line.Replace("ZenriFen_Basic,1.8.0227,", header)))
+            Try
+                Ui.WithDashboard(Sub(dashboard)
+                                     dashboard.cboComPort.Text = Ui.KitPort
+                                     ReadUntil(dashboard, Function() Ui.Boxes.Count > 0)
+                                     Dim version = header.Split(","c)(1)
+                                     Assert.Equal("Arduino Firmware: The BELLATRO Kit runs Arduino firmware " & version & ", but this dashboard expects 1.8.0227." & vbCr &
+                                                  "Would you like to open the Arduino code to update the kit?", Ui.Boxes.Single())
+                                 End Sub)
+            Finally
+                kit.Kill()
+            End Try
+        Next
+    End Sub
+
+    <Fact>
+    Sub SavingALogWritesOneRowPerReadingAndOffersIt()
+        Dim kit = Ui.StartKit(Ui.BasicKitLines())
+        Try
+            Ui.WithDashboard(Sub(dashboard)
+                                 File.Delete(Ui.Opened)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 dashboard.CheckBox_savelog.Checked = True
+                                 Ui.Answers("Log File Saved") = DialogResult.Yes
+                                 Dim times As New HashSet(Of String)
+                                 ReadUntil(dashboard, Function() times.Add(dashboard.Label_time.Text) AndAlso times.Count > 10)
+                                 Dim log = CStr(Ui.Field(dashboard, "LogFileName"))
+                                 Assert.Equal({": Data log will be saved.", "Log File Saved: Log file saved as " & log & vbCr & "Would you like to open it?"}, Ui.Boxes)
+                                 ' The kit ends its lines with a carriage return that the row keeps, so rows are
+                                 ' told apart by their line feeds.
+                                 Dim rows = File.ReadAllText(log).Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                                 Assert.InRange(rows.Length, 10, 1000)
+                                 Assert.All(rows, Sub(row) Assert.Equal(14, row.Split(","c).Length))
+                                 Ui.Pump(Function() File.Exists(Ui.Opened))
+                                 Assert.Equal({"Excel stand-in asked to open: " & log.Replace("\", "")}, File.ReadAllLines(Ui.Opened))
+                             End Sub)
+        Finally
+            kit.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Sub SimulationShowsGeneratedReadingsAndStopsWithoutError()
+        Ui.WithDashboard(Sub(dashboard)
+                             dashboard.CheckBoxSimulate.Checked = True
+                             Ui.Once(Function() dashboard.Label3.Text <> "", Sub() Ui.Click(dashboard.PictureBox_4))
+                             ReadUntil(dashboard, Function() dashboard.LabelPercentage.Text <> "0%")
+                             Assert.Empty(Ui.Boxes)
+                             Assert.Equal(7, dashboard.Label3.Text.Split(","c).Length)
+                             Assert.Equal(dashboard.Label3.Text.Split(","c)(4), dashboard.LabelSensor4Value.Text)
+                             Assert.NotEqual("0%", dashboard.LabelPercentage.Text)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Sub EachSetReplaysItsSampleFile()
+        Ui.WithDashboard(Sub(dashboard)
+                             For Each replay In {(0, "ZenriFen_samplefile.log", 0), (1, "ZenriFen_samplefile_extended.log", 2), (2, "ZenriFen_samplefile_Premium.log", 2)}
+                                 dashboard.ComboBoxBasicProPremium.SelectedIndex = replay.Item1
+                                 Ui.Boxes.Clear()
+                                 dashboard.ButtonReadFile.PerformClick()
+                                 Assert.Equal({": End of data!"}, Ui.Boxes)
+                                 Dim last = File.ReadAllLines(Path.Combine(Ui.Installed, replay.Item2)).Last().Split(","c).Skip(replay.Item3).ToArray()
+                                 Select Case replay.Item1
+                                     Case 0
+                                         Assert.Equal(last(2), dashboard.LabelSensor2Value.Text)
+                                         Assert.Equal(last(9), dashboard.LabelSensor9Value.Text)
+                                         Assert.Equal(10, Ui.Field(dashboard, "SelectedBox"))
+                                     Case 1
+                                         Assert.Equal(String.Join(",", last(1), last(2), last(3)), dashboard.LabelSensor3Value.Text)
+                                         Assert.Equal(last(14), dashboard.LabelSensor10Value.Text)
+                                     Case 2
+                                         Assert.Equal(last(6), dashboard.LabelSensor6Value.Text)
+                                         Assert.Equal(last(9), dashboard.LabelSensor9Value.Text)
+                                 End Select
+                                 Assert.False(Global.ZenriFen.My.MyProject.Forms.Form8_Progress.Visible)
+                             Next
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Sub AMissingSampleFileLeavesTheDashboardUsable()
+        Dim sample = Path.Combine(Ui.Installed, "ZenriFen_samplefile.log")
+        File.Move(sample, sample & ".away")
+        Try
+            Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.ButtonReadFile.PerformClick()
+                                 Assert.Equal({"Error!: File does not exist!"}, Ui.Boxes)
+                                 Assert.True(dashboard.ButtonReadFile.Enabled)
+                                 Assert.True(dashboard.ButtonReadSerial.Enabled)
+                                 Assert.False(Global.ZenriFen.My.MyProject.Forms.Form8_Progress.Visible)
+                             End Sub)
+        Finally
+            File.Move(sample & ".away", sample)
+        End Try
+    End Sub
+
+    <Fact>
+    Sub APortThatCannotBeOpenedIsReported()
+        Ui.WithDashboard(Sub(dashboard)
+                             dashboard.cboComPort.Text = "/dev/ttyUSB-none"
+                             dashboard.ButtonReadSerial.PerformClick()
+                             Assert.Equal(2, Ui.Boxes.Count)
+                             Dim refusal = Assert.ThrowsAny(Of Exception)(Sub() Call New IO.Ports.SerialPort("/dev/ttyUSB-none").Open())
+                             Assert.EndsWith(": " & refusal.Message, Ui.Boxes(0))
+                             Assert.StartsWith("Error!: ", Ui.Boxes(1))
+                             Assert.True(dashboard.ButtonReadSerial.Enabled)
+                         End Sub)
+    End Sub
+
+End Class
