@@ -8,9 +8,7 @@ Public Class ReadingTests
 
     <Fact>
     Sub ReadingTheKitShowsItsValuesUntilStopped()
-        Dim kit = Ui.StartKit(Ui.BasicKitLines().Take(15))
-        Try
-            Ui.WithDashboard(Sub(dashboard)
+        Ui.WithKit(Ui.BasicKitLines().Take(15), Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                  dashboard.cboComPort.Text = Ui.KitPort
                                  ReadUntil(dashboard, Function() dashboard.LabelGage.Text <> "0.0" AndAlso dashboard.LabelPercentage.Text <> "0%")
                                  Assert.Empty(Ui.Boxes)
@@ -24,17 +22,12 @@ Public Class ReadingTests
                                  Assert.False(DirectCast(Ui.Field(dashboard, "com1"), IO.Ports.SerialPort).IsOpen)
                                  Assert.True(dashboard.ButtonReadSerial.Enabled)
                                  Assert.False(dashboard.ButtonStopSerial.Enabled)
-                             End Sub)
-        Finally
-            kit.Kill()
-        End Try
+                             End Sub))
     End Sub
 
     <Fact>
     Sub AModuleClickedWhileReadingStaysPickedInManualMode()
-        Dim kit = Ui.StartKit(Ui.BasicKitLines().Take(15))
-        Try
-            Ui.WithDashboard(Sub(dashboard)
+        Ui.WithKit(Ui.BasicKitLines().Take(15), Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                  dashboard.cboComPort.Text = Ui.KitPort
                                  Ui.Once(Function() dashboard.Label3.Text <> "", Sub() Ui.Click(dashboard.PictureBox_2))
                                  Dim readings = 0
@@ -44,35 +37,25 @@ Public Class ReadingTests
                                                       End Function)
                                  Assert.Equal(2, Ui.Field(dashboard, "SelectedBox"))
                                  Assert.Equal("2", dashboard.LabelNumber.Text)
-                             End Sub)
-        Finally
-            kit.Kill()
-        End Try
+                             End Sub))
     End Sub
 
     <Fact>
     Sub AnotherFirmwareVersionOrFieldCountAsksToUpdateTheKit()
         For Each header In {"ZenriFen_Basic,1.7.0001,", "ZenriFen_Basic,1.8.0227,0,"}
-            Dim kit = Ui.StartKit(Ui.BasicKitLines().Take(15).Select(Function(line) line.Replace("ZenriFen_Basic,1.8.0227,", header)))
-            Try
-                Ui.WithDashboard(Sub(dashboard)
+            Ui.WithKit(Ui.BasicKitLines().Take(15).Select(Function(line) line.Replace("ZenriFen_Basic,1.8.0227,", header)), Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                      dashboard.cboComPort.Text = Ui.KitPort
                                      ReadUntil(dashboard, Function() Ui.Boxes.Count > 0)
                                      Dim version = header.Split(","c)(1)
                                      Assert.Equal("Arduino Firmware: The BELLATRO Kit runs Arduino firmware " & version & ", but this dashboard expects 1.8.0227." & vbCr &
-                                                  "Would you like to open the Arduino code to update the kit?", Ui.Boxes.Single())
-                                 End Sub)
-            Finally
-                kit.Kill()
-            End Try
+                                                  "Would you like to open the Arduino code to update the kit?", String.Join("|", Ui.Boxes))
+                                 End Sub))
         Next
     End Sub
 
     <Fact>
     Sub SavingALogWritesOneRowPerReadingAndOffersIt()
-        Dim kit = Ui.StartKit(Ui.BasicKitLines())
-        Try
-            Ui.WithDashboard(Sub(dashboard)
+        Ui.WithKit(Ui.BasicKitLines(), Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                  File.Delete(Ui.Opened)
                                  dashboard.cboComPort.Text = Ui.KitPort
                                  dashboard.CheckBox_savelog.Checked = True
@@ -88,10 +71,7 @@ Public Class ReadingTests
                                  Assert.All(rows, Sub(row) Assert.Equal(14, row.Split(","c).Length))
                                  Ui.Pump(Function() File.Exists(Ui.Opened))
                                  Assert.Equal({"Excel stand-in asked to open: " & log.Replace("\", "")}, File.ReadAllLines(Ui.Opened))
-                             End Sub)
-        Finally
-            kit.Kill()
-        End Try
+                             End Sub))
     End Sub
 
     <Fact>

@@ -109,6 +109,11 @@ Module Ui
                     For Each form In Application.OpenForms.Cast(Of Form)().ToList()
                         form.Close()
                     Next
+                    ' Default forms that were made but never shown are dropped too.
+                    Dim forms = Global.ZenriFen.My.MyProject.Forms
+                    For Each defaultForm In forms.GetType().GetProperties().Where(Function(p) p.CanWrite)
+                        defaultForm.SetValue(forms, Nothing)
+                    Next
                     Application.DoEvents()
                 End Try
             End Sub)
@@ -142,14 +147,25 @@ Module Ui
         Return Field(dashboard, "Sensor")
     End Function
 
-    ''' <summary>Starts the kit stand-in writing these lines to KitPort every 20 ms; kill it when done.</summary>
-    Function StartKit(lines As IEnumerable(Of String)) As Process
+    ''' <summary>
+    ''' Runs body while the kit stand-in writes these lines to KitPort every 20 ms; body may end
+    ''' the kit early.
+    ''' </summary>
+    Sub WithKit(lines As IEnumerable(Of String), body As Action(Of Process))
         Dim file = Path.Combine(Config, "kit.txt")
         IO.File.WriteAllLines(file, lines)
+        IO.File.Delete(KitPort)
         Dim kit = Process.Start(New ProcessStartInfo("python3", String.Format("""{0}"" ""{1}"" {2} 0.02", Path.Combine(Repo, "stubs", "kit", "kit.py"), file, KitPort)) With {.UseShellExecute = False})
-        Pump(Function() IO.File.Exists(KitPort))
-        Return kit
-    End Function
+        Try
+            Do Until IO.File.Exists(KitPort) OrElse kit.HasExited
+                Thread.Sleep(10)
+            Loop
+            body(kit)
+        Finally
+            If Not kit.HasExited Then kit.Kill()
+            kit.WaitForExit()
+        End Try
+    End Sub
 
     ''' <summary>The kit's Basic lines: the Basic sample rows behind the header fields.</summary>
     Function BasicKitLines() As IEnumerable(Of String)
