@@ -131,7 +131,7 @@ Public Class ReadingTests
     End Sub
 
     <Fact>
-    Sub APortThatCannotBeOpenedIsReported()
+    Sub ReadingErrorsAreReported()
         Ui.WithDashboard(Sub(dashboard)
                              dashboard.cboComPort.Text = "/dev/ttyUSB-none"
                              dashboard.ButtonReadSerial.PerformClick()
@@ -141,6 +141,21 @@ Public Class ReadingTests
                              Assert.StartsWith("Error!: ", Ui.Boxes(1))
                              Assert.True(dashboard.ButtonReadSerial.Enabled)
                          End Sub)
+        Ui.WithKit(Ui.BasicKitLines(), Sub(kit) Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 Ui.Once(Function() dashboard.Label3.Text <> "", Sub() Process.Start("kill", "-STOP " & kit.Id).WaitForExit())
+                                 dashboard.ButtonReadSerial.PerformClick()
+                                 Assert.Equal({"Error!: Error: Serial Port read timed out."}, Ui.Boxes)
+                             End Sub))
+        Ui.WithKit({"5,6,7,8,9,10,11,12,13,14,15"}, Sub(kit) Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 ReadUntil(dashboard, Function() dashboard.LabelSensor10Value.Text = "14")
+                                 Assert.Equal({"BELLATRO Kit Not Present: BELLATRO Kit is not connected! You can still use the BELLATRO Dashboard to plot sensor signals from your Arduino."}, Ui.Boxes)
+                                 Assert.Equal("Unknown Device!", dashboard.LabelLCD.Text)
+                                 Assert.Equal("Sensor #1=", dashboard.LabelSensor1.Text)
+                                 Assert.Equal("5", dashboard.LabelSensor1Value.Text)
+                                 Assert.False(dashboard.ButtonExpand.Enabled)
+                             End Sub))
     End Sub
 
 End Class

@@ -22,6 +22,29 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Sub WithoutTheInstalledFolderItWarnsAndEnds()
+        Dim config = Path.Combine(Ui.Config, "uninstalled")
+        Directory.CreateDirectory(config)
+        Dim start As New ProcessStartInfo("mono", """" & GetType(Form1_Dashboard).Assembly.Location & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("XDG_CONFIG_HOME") = config
+        Using dashboard = Process.Start(start)
+            ' xdotool finds the warning's window and answers it as a user's Enter key does.
+            Dim found = ""
+            For i = 1 To 100
+                Dim search = Process.Start(New ProcessStartInfo("xdotool", "search --name ^Warning!$") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                found = search.StandardOutput.ReadToEnd().Trim()
+                search.WaitForExit()
+                If found <> "" OrElse dashboard.HasExited Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Assert.NotEqual("", found)
+            Process.Start("xdotool", "key --window " & found.Split()(0) & " Return").WaitForExit()
+            Assert.True(dashboard.WaitForExit(10000))
+            Assert.Equal(0, dashboard.ExitCode)
+        End Using
+    End Sub
+
+    <Fact>
     Sub AboutShowsTheVersionAndFirmware()
         Ui.WithDashboard(Sub(dashboard)
                              Ui.Click(dashboard.PictureBox7)
