@@ -1340,7 +1340,9 @@ Partial Class Form1_Dashboard
         Me.GroupBoxRGBLED.ResumeLayout(False)
         Me.GroupBoxRGBLED.PerformLayout()
         Me.PictureBox6.ResumeLayout(False)
+        Me.PictureBox6.PerformLayout()
         Me.PictureBoxBar.ResumeLayout(False)
+        Me.PictureBoxBar.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
