@@ -66,14 +66,17 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub BaudRateOtherThan9600BringsTheReminder()
-        Ui.WithDashboard(Sub(dashboard)
-                             dashboard.ComboBoxBaudRate.SelectedItem = "19200"
-                             Assert.Single(Ui.Boxes)
-                             Assert.StartsWith("Baud rate updated!", Ui.Boxes(0).Substring(Ui.Boxes(0).IndexOf(": ") + 2))
-                             dashboard.ComboBoxBaudRate.SelectedItem = "9600"
-                             Assert.Single(Ui.Boxes)
-                         End Sub)
+    Sub BaudRateOtherThan9600BringsTheReminderAndOpensThePort()
+        Ui.WithKit(Ui.BasicKitLines(), Sub(kit) Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.ComboBoxBaudRate.SelectedItem = "9600"
+                                 Assert.Empty(Ui.Boxes)
+                                 dashboard.ComboBoxBaudRate.SelectedItem = "19200"
+                                 Assert.StartsWith("Baud rate updated!", Ui.Boxes.Single().Substring(Ui.Boxes(0).IndexOf(": ") + 2))
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 Ui.Once(Function() dashboard.Label3.Text <> "", Sub() dashboard.ButtonStopSerial.PerformClick())
+                                 dashboard.ButtonReadSerial.PerformClick()
+                                 Assert.Equal(19200, DirectCast(Ui.Field(dashboard, "com1"), IO.Ports.SerialPort).BaudRate)
+                             End Sub))
     End Sub
 
     <Fact>
