@@ -447,6 +447,7 @@ Partial Public Class Form1_Dashboard
         SwitchBetweenBasicExtended()
 
     End Sub
+
     Private Sub ButtonReadSerial_Click(sender As Object, e As EventArgs) Handles ButtonReadSerial.Click
         flagreadlog = False
         ButtonStopSerial.Enabled = True
