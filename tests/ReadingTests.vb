@@ -7,7 +7,7 @@ Public Class ReadingTests
     End Sub
 
     <Fact>
-    Sub ReadingTheKitShowsItsValuesUntilStopped()
+    Sub ReadingTheKitShowsItsEditionAndValuesUntilStopped()
         Ui.WithKit(Ui.BasicKitLines().Take(15), Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                  dashboard.cboComPort.Text = Ui.KitPort
                                  ReadUntil(dashboard, Function() dashboard.LabelGage.Text <> "0.0" AndAlso dashboard.LabelPercentage.Text <> "0%")
@@ -25,6 +25,16 @@ Public Class ReadingTests
                                  Assert.False(DirectCast(Ui.Field(dashboard, "com1"), IO.Ports.SerialPort).IsOpen)
                                  Assert.True(dashboard.ButtonReadSerial.Enabled)
                                  Assert.False(dashboard.ButtonStopSerial.Enabled)
+                             End Sub))
+        Dim extended = File.ReadAllLines(Path.Combine(Ui.Installed, "ZenriFen_samplefile_extended.log"))
+        Ui.WithKit(extended, Sub(kit) Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 ReadUntil(dashboard, Function() dashboard.Label3.Text <> "")
+                                 Assert.Empty(Ui.Boxes)
+                                 Assert.True(flag_ExtendedSensors)
+                                 Assert.Equal("11-Relay=", dashboard.LabelSensor1.Text)
+                                 Dim fields = dashboard.Label3.Text.Split(","c)
+                                 Assert.Equal(String.Join(",", fields(4), fields(5), fields(6)), dashboard.LabelSensor4Value.Text)
                              End Sub))
     End Sub
 
