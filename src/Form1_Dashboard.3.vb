@@ -5,7 +5,7 @@ Partial Public Class Form1_Dashboard
     Inherits System.Windows.Forms.Form
 
     Private Sub Form1_Dashboard_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-
+        End
     End Sub
 
 

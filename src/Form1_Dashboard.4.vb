@@ -1018,7 +1018,7 @@ Partial Public Class Form1_Dashboard
                             ' After the first wrap, the scope picture widens by one pixel per
                             ' reading and scrolls to its right end.
                             MyPic8.Width = MyPic8.Width + 1
-                            Form2_Scope.Panel1.HorizontalScroll.Value = Form2_Scope.Panel1.HorizontalScroll.Maximum
+                            Form2_Scope.Panel1.AutoScrollPosition = New Point(MyPic8.Width, 0)
                             If Not Form2_Scope.PictureBox2.Visible Then
                                 Form2_Scope.PictureBox2.Visible = True
                             End If

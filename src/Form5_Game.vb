@@ -91,6 +91,11 @@ Public Class Form5_Game
         PictureBoxDown.Visible = False
     End Sub
 
+    Private Sub Buttons_PreviewKeyDown(ByVal sender As Object, ByVal e As PreviewKeyDownEventArgs) Handles Button1.PreviewKeyDown, Button2.PreviewKeyDown
+        ' The arrow keys move the ball instead of the focus.
+        e.IsInputKey = True
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim time_Game As DateTime = Now()
         ' Only the minutes part is shown, so 75.3 seconds reads 01:15.30 and a full hour reads 00.

@@ -80,12 +80,15 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub QuitThanksTheUser()
-        Ui.WithDashboard(Sub(dashboard)
-                             dashboard.Close()
-                             Assert.Equal({"Quitting ...: Thank you for using the BELLATRO Dashboard!"}, Ui.Boxes)
-                             Assert.True(dashboard.IsDisposed)
-                         End Sub)
+    Sub QuitThanksTheUserAndClosesThePort()
+        Ui.WithKit(Ui.BasicKitLines(), Sub(kit) Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 ' Posted, since Mono does not tick the box watcher again inside its own tick.
+                                 Ui.Once(Function() dashboard.Label3.Text <> "", Sub() dashboard.BeginInvoke(New Action(Sub() Ui.Raise(dashboard, "OnFormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False)))))
+                                 dashboard.ButtonReadSerial.PerformClick()
+                                 Assert.Equal({"Quitting ...: Thank you for using the BELLATRO Dashboard!"}, Ui.Boxes)
+                                 Assert.False(DirectCast(Ui.Field(dashboard, "com1"), IO.Ports.SerialPort).IsOpen)
+                             End Sub))
     End Sub
 
 End Class

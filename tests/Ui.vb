@@ -87,7 +87,8 @@ Module Ui
 
     ''' <summary>
     ''' Opens the dashboard as My.Application starts it, with the module-wide state of a fresh start,
-    ''' runs body on it and closes every window afterwards.
+    ''' runs body on it and disposes every window afterwards: closing the dashboard would end the
+    ''' process.
     ''' </summary>
     Sub WithDashboard(body As Action(Of Form1_Dashboard))
         Run(Sub()
@@ -107,7 +108,7 @@ Module Ui
                     body(dashboard)
                 Finally
                     For Each form In Application.OpenForms.Cast(Of Form)().ToList()
-                        form.Close()
+                        form.Dispose()
                     Next
                     ' Default forms that were made but never shown are dropped too.
                     Dim forms = Global.ZenriFen.My.MyProject.Forms
@@ -137,6 +138,17 @@ Module Ui
     ''' <summary>Raises an event of a control the way a user's click or key does.</summary>
     Sub Raise(control As Control, method As String, args As EventArgs)
         control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
+    End Sub
+
+    ''' <summary>
+    ''' Sends a key to a control as the message loop does: first to its pre-processing, then, unless
+    ''' that takes it, to its window procedure.
+    ''' </summary>
+    Sub Press(control As Control, key As Keys)
+        Dim message = Windows.Forms.Message.Create(control.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If control.PreProcessControlMessage(message) <> PreProcessControlState.MessageProcessed Then
+            control.GetType().GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {message})
+        End If
     End Sub
 
     Sub Click(control As Control)

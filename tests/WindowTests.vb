@@ -8,11 +8,12 @@ Public Class WindowTests
                                  Assert.True(scope.Visible)
                                  Dim width = scope.PictureBox1.Width
                                  dashboard.cboComPort.Text = Ui.KitPort
-                                 Ui.Once(Function() scope.PictureBox2.Visible, Sub() dashboard.ButtonStopSerial.PerformClick(), 30)
+                                 Ui.Once(Function() scope.PictureBox1.Width > scope.Panel1.ClientSize.Width, Sub() dashboard.ButtonStopSerial.PerformClick(), 40)
                                  dashboard.ButtonReadSerial.PerformClick()
                                  Assert.True(scope.PictureBox2.Visible)
                                  Assert.Equal(10, Ui.Field(dashboard, "time_offset"))
                                  Assert.True(scope.PictureBox1.Width > width)
+                                 Assert.Equal(scope.Panel1.ClientSize.Width, scope.PictureBox1.Left + scope.PictureBox1.Width)
                                  Dim copy = CType(scope.PictureBox1.Image, Bitmap)
                                  Assert.Equal(10 * width, copy.Width)
                                  Dim red = Color.Red.ToArgb()
@@ -52,10 +53,13 @@ Public Class WindowTests
                              Dim game = Global.ZenriFen.My.MyProject.Forms.Form5_Game
                              Assert.True(game.Visible)
                              Dim moves As New List(Of String)
-                             For Each key In {Keys.Right, Keys.Down, Keys.Left, Keys.Up, Keys.Shift Or Keys.Right}
-                                 Ui.Raise(game, "OnKeyDown", New KeyEventArgs(key))
+                             game.Button1.Focus()
+                             For Each key In {Keys.Right, Keys.Down, Keys.Left, Keys.Up}
+                                 Ui.Press(game.Button1, key)
                                  moves.Add(game.m_X & "," & game.m_Y)
                              Next
+                             Ui.Raise(game, "OnKeyDown", New KeyEventArgs(Keys.Shift Or Keys.Right))
+                             moves.Add(game.m_X & "," & game.m_Y)
                              Assert.Equal({"585,30", "585,35", "580,35", "580,30", "580,30"}, moves)
 
                              game.Button1.PerformClick()
