@@ -1,16 +1,10 @@
 Public Class ReadingTests
 
-    ''' <summary>Clicks Read, lets the dashboard read until done holds, then clicks Stop.</summary>
-    Private Sub ReadUntil(dashboard As Form1_Dashboard, done As Func(Of Boolean), Optional seconds As Integer = 20)
-        Ui.Once(done, Sub() dashboard.ButtonStopSerial.PerformClick(), seconds)
-        dashboard.ButtonReadSerial.PerformClick()
-    End Sub
-
     <Fact>
     Sub ReadingTheKitShowsItsEditionAndValuesUntilStopped()
         Ui.WithKit(Ui.BasicKitLines().Take(15), Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                  dashboard.cboComPort.Text = Ui.KitPort
-                                 ReadUntil(dashboard, Function() dashboard.LabelGage.Text <> "0.0" AndAlso dashboard.LabelPercentage.Text <> "0%")
+                                 Ui.ReadUntil(dashboard, Function() dashboard.LabelGage.Text <> "0.0" AndAlso dashboard.LabelPercentage.Text <> "0%")
                                  Assert.Empty(Ui.Boxes)
                                  Assert.Equal(4, Ui.Field(dashboard, "SelectedBox"))
                                  Assert.Equal("Auto", dashboard.LabelSensorDetectionMode.Text)
@@ -29,7 +23,7 @@ Public Class ReadingTests
         Dim extended = File.ReadAllLines(Path.Combine(Ui.Installed, "ZenriFen_samplefile_extended.log"))
         Ui.WithKit(extended, Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                  dashboard.cboComPort.Text = Ui.KitPort
-                                 ReadUntil(dashboard, Function() dashboard.Label3.Text <> "")
+                                 Ui.ReadUntil(dashboard, Function() dashboard.Label3.Text <> "")
                                  Assert.Empty(Ui.Boxes)
                                  Assert.True(flag_ExtendedSensors)
                                  Assert.Equal("11-Relay=", dashboard.LabelSensor1.Text)
@@ -44,7 +38,7 @@ Public Class ReadingTests
                                  dashboard.cboComPort.Text = Ui.KitPort
                                  Ui.Once(Function() dashboard.Label3.Text <> "", Sub() Ui.Click(dashboard.PictureBox_2))
                                  Dim readings = 0
-                                 ReadUntil(dashboard, Function()
+                                 Ui.ReadUntil(dashboard, Function()
                                                           readings += 1
                                                           Return dashboard.LabelSensorDetectionMode.Text = "Manual" AndAlso readings > 20
                                                       End Function)
@@ -58,7 +52,7 @@ Public Class ReadingTests
         For Each header In {"ZenriFen_Basic,1.7.0001,", "ZenriFen_Basic,1.8.0227,0,"}
             Ui.WithKit(Ui.BasicKitLines().Take(15).Select(Function(line) line.Replace("ZenriFen_Basic,1.8.0227,", header)), Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                      dashboard.cboComPort.Text = Ui.KitPort
-                                     ReadUntil(dashboard, Function() Ui.Boxes.Count > 0)
+                                     Ui.ReadUntil(dashboard, Function() Ui.Boxes.Count > 0)
                                      Dim version = header.Split(","c)(1)
                                      Assert.Equal("Arduino Firmware: The BELLATRO Kit runs Arduino firmware " & version & ", but this dashboard expects 1.8.0227." & vbCr &
                                                   "Would you like to open the Arduino code to update the kit?", String.Join("|", Ui.Boxes))
@@ -74,7 +68,7 @@ Public Class ReadingTests
                                  dashboard.CheckBox_savelog.Checked = True
                                  Ui.Answers("Log File Saved") = DialogResult.Yes
                                  Dim times As New HashSet(Of String)
-                                 ReadUntil(dashboard, Function() times.Add(dashboard.Label_time.Text) AndAlso times.Count > 10)
+                                 Ui.ReadUntil(dashboard, Function() times.Add(dashboard.Label_time.Text) AndAlso times.Count > 10)
                                  Dim log = CStr(Ui.Field(dashboard, "LogFileName"))
                                  Assert.Equal({": Data log will be saved.", "Log File Saved: Log file saved as " & log & vbCr & "Would you like to open it?"}, Ui.Boxes)
                                  ' The kit ends its lines with a carriage return that the row keeps, so rows are
@@ -92,7 +86,7 @@ Public Class ReadingTests
         Ui.WithDashboard(Sub(dashboard)
                              dashboard.CheckBoxSimulate.Checked = True
                              Ui.Once(Function() dashboard.Label3.Text <> "", Sub() Ui.Click(dashboard.PictureBox_4))
-                             ReadUntil(dashboard, Function() dashboard.LabelPercentage.Text <> "0%")
+                             Ui.ReadUntil(dashboard, Function() dashboard.LabelPercentage.Text <> "0%")
                              Assert.Empty(Ui.Boxes)
                              Assert.Equal(7, dashboard.Label3.Text.Split(","c).Length)
                              Assert.Equal(dashboard.Label3.Text.Split(","c)(4), dashboard.LabelSensor4Value.Text)
@@ -162,7 +156,7 @@ Public Class ReadingTests
                              End Sub))
         Ui.WithKit({"5,6,7,8,9,10,11,12,13,14,15"}, Sub(kit) Ui.WithDashboard(Sub(dashboard)
                                  dashboard.cboComPort.Text = Ui.KitPort
-                                 ReadUntil(dashboard, Function() dashboard.LabelSensor10Value.Text = "14")
+                                 Ui.ReadUntil(dashboard, Function() dashboard.LabelSensor10Value.Text = "14")
                                  Assert.Equal({"BELLATRO Kit Not Present: BELLATRO Kit is not connected! You can still use the BELLATRO Dashboard to plot sensor signals from your Arduino."}, Ui.Boxes)
                                  Assert.Equal("Unknown Device!", dashboard.LabelLCD.Text)
                                  Assert.Equal("Sensor #1=", dashboard.LabelSensor1.Text)

@@ -73,8 +73,7 @@ Public Class StartTests
                                  dashboard.ComboBoxBaudRate.SelectedItem = "19200"
                                  Assert.StartsWith("Baud rate updated!", Ui.Boxes.Single().Substring(Ui.Boxes(0).IndexOf(": ") + 2))
                                  dashboard.cboComPort.Text = Ui.KitPort
-                                 Ui.Once(Function() dashboard.Label3.Text <> "", Sub() dashboard.ButtonStopSerial.PerformClick())
-                                 dashboard.ButtonReadSerial.PerformClick()
+                                 Ui.ReadUntil(dashboard, Function() dashboard.Label3.Text <> "")
                                  Assert.Equal(19200, DirectCast(Ui.Field(dashboard, "com1"), IO.Ports.SerialPort).BaudRate)
                              End Sub))
     End Sub

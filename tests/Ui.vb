@@ -126,6 +126,12 @@ Module Ui
         Pending.Add(New KeyValuePair(Of Func(Of Boolean), Action)(Function() condition() OrElse Now > deadline, action))
     End Sub
 
+    ''' <summary>Clicks Read, lets the dashboard read until done holds, then clicks Stop.</summary>
+    Sub ReadUntil(dashboard As Form1_Dashboard, done As Func(Of Boolean), Optional seconds As Integer = 20)
+        Once(done, Sub() dashboard.ButtonStopSerial.PerformClick(), seconds)
+        dashboard.ButtonReadSerial.PerformClick()
+    End Sub
+
     ''' <summary>Pumps the forms' messages until condition holds or the seconds are up.</summary>
     Sub Pump(condition As Func(Of Boolean), Optional seconds As Integer = 10)
         Dim deadline = Now.AddSeconds(seconds)

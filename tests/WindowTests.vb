@@ -8,8 +8,7 @@ Public Class WindowTests
                                  Assert.True(scope.Visible)
                                  Dim width = scope.PictureBox1.Width
                                  dashboard.cboComPort.Text = Ui.KitPort
-                                 Ui.Once(Function() scope.PictureBox1.Width > scope.Panel1.ClientSize.Width, Sub() dashboard.ButtonStopSerial.PerformClick(), 40)
-                                 dashboard.ButtonReadSerial.PerformClick()
+                                 Ui.ReadUntil(dashboard, Function() scope.PictureBox1.Width > scope.Panel1.ClientSize.Width, 40)
                                  Assert.True(scope.PictureBox2.Visible)
                                  Assert.Equal(10, Ui.Field(dashboard, "time_offset"))
                                  Assert.True(scope.PictureBox1.Width > width)
