@@ -85,7 +85,10 @@ Public Class StartTests
                                  ' Posted, since Mono does not tick the box watcher again inside its own tick.
                                  Ui.Once(Function() dashboard.Label3.Text <> "", Sub() dashboard.BeginInvoke(New Action(Sub() Ui.Raise(dashboard, "OnFormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False)))))
                                  dashboard.ButtonReadSerial.PerformClick()
-                                 Assert.Equal({"Quitting ...: Thank you for using the BELLATRO Dashboard!"}, Ui.Boxes)
+                                 Assert.Equal("Quitting ...: Thank you for using the BELLATRO Dashboard!", Ui.Boxes(0))
+                                 ' The program ends after this box; here reading goes on, and when the close came
+                                 ' within its read step, that step next finds the port closed.
+                                 Assert.All(Ui.Boxes.Skip(1), Sub(box) Assert.Equal("USB Cable: USB cable disconnected!", box))
                                  Assert.False(DirectCast(Ui.Field(dashboard, "com1"), IO.Ports.SerialPort).IsOpen)
                              End Sub))
     End Sub
