@@ -43,7 +43,8 @@ Partial Public Class Form1_Dashboard
         g.DrawString("Time (s)", myfont, Brushes.Red, x0 + Xmax, y0 + 10)
         'Draw x-axis number line
 
-        numberline = Int(Xmax / Math.Max(Sensor.timeReset, 1))
+        ' At least 1 px, so a window of more seconds than pixels still steps along the axis.
+        numberline = Math.Max(Int(Xmax / Math.Max(Sensor.timeReset, 1)), 1)
         ' Pixels between value grid lines, rounded down to a multiple of 10. With Ymax=240 this
         ' gives 20 px.
         numberscale = Int(Ymax / 100) * 10
@@ -71,8 +72,9 @@ Partial Public Class Form1_Dashboard
         g.DrawString(Units, myfont, Brushes.Red, x0 - 45, y0 - Ymax - 30)
         Dim a As Integer
         ' Labels get two decimals when the value at the top of the axis is under 20, and whole
-        ' numbers otherwise.
-        If Ymax / Sensor.scy + Sensor.offsety / Val(TextBox1.Text) < 20 Then
+        ' numbers otherwise. The offset is divided by the scale factor, taken as at least 0.1 as
+        ' Enter keeps it, so a factor still being typed, empty or not a number, divides by no zero.
+        If Ymax / Sensor.scy + Sensor.offsety / Math.Max(Val(TextBox1.Text), 0.1) < 20 Then
             a = 2
         Else
             a = 0
@@ -84,8 +86,13 @@ Partial Public Class Form1_Dashboard
             g.DrawLine(GridPen2, x0, y0 - yValue, x0 + Xmax - 5, y0 - yValue)
             ' A pixel height maps back to a reading as yValue/scy plus the scaled offset. At
             ' scy=10, a height of 20 px reads 2 before the offset.
-            g.DrawString(Trim(Math.Round(yValue / Sensor.scy + Sensor.offsety / Val(TextBox1.Text), a)), Me.Font, Brushes.Black, x0 - 30, y0 - yValue - 5)
+            g.DrawString(Trim(Math.Round(yValue / Sensor.scy + Sensor.offsety / Math.Max(Val(TextBox1.Text), 0.1), a)), Me.Font, Brushes.Black, x0 - 30, y0 - yValue - 5)
         Next
+        MyPen.Dispose()
+        GridPen.Dispose()
+        GridPen2.Dispose()
+        MyBrush.Dispose()
+        myfont.Dispose()
 
     End Sub
     'Draw temperature scale
@@ -124,6 +131,7 @@ Partial Public Class Form1_Dashboard
                 g.DrawLine(GridPen, x - 5, y - n * (i), x, y - n * (i))
                 g.DrawString(Trim(numberMin + n * numberscale), Me.Font, Brushes.Black, x - 30, y - n * (i) - 5)
             Next
+            g.Dispose()
             ' The right scale reuses y, scaleSize and the tick spacing from PictureBox4. Its ticks
             ' line up with the Celsius ticks only when both boxes are the same height.
             x = .Width * 0.05
@@ -140,7 +148,13 @@ Partial Public Class Form1_Dashboard
                 ' giving 50, 68, 86, 104 and 122.
                 g.DrawString(Trim((numberMin * 1.8 + 32) + n * numberscale * 9 / 5), Me.Font, Brushes.Black, x + 5, y - n * (i) - 5)
             Next
+            g.Dispose()
         End With
+        GridPen.Dispose()
+        GridPen2.Dispose()
+        myfont.Dispose()
+        myfont2.Dispose()
+        MyPen.Dispose()
         With PictureBoxTemp
             g = .CreateGraphics
             MyPen = New Pen(Color.Black, 2)
@@ -151,6 +165,9 @@ Partial Public Class Form1_Dashboard
             scaleSize = .Height - 4
             Y_offset = scaleSize * 0.5
             g.DrawRectangle(MyPen, x, y, rectWidth, scaleSize)
+            g.Dispose()
+            MyPen.Dispose()
+            MyBrush.Dispose()
         End With
     End Sub
 
@@ -205,6 +222,7 @@ Partial Public Class Form1_Dashboard
             Xmax = .Width * 10
             Ymax = .Height
         End With
+        g1.Dispose()
         Dim myBitmap As Bitmap = New Bitmap(Xmax, Ymax)
         Dim g2 As Graphics = System.Drawing.Graphics.FromImage(myBitmap)
         Dim j As Point() = New Point(1) {New Point(x_delta, y_delta), New Point(x_delta + myForm.PictureBox1.Width * 10, y_delta)}
@@ -214,7 +232,9 @@ Partial Public Class Form1_Dashboard
             pointdraw = New Point(1) {New Point(CInt(x_delta + i), y_delta), New Point(CInt(x_delta + i), myForm.PictureBox1.Height * 0.1)}
             g2.DrawLines(pen_back, pointdraw)
         Next
+        Dim oldImage As Image = myForm.PictureBox1.Image
         myForm.PictureBox1.Image = myBitmap
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         getinitialdata(drawcoordinate, myForm.PictureBox1)
         ' The chart origin is fixed at 50 px and the time axis is stretched to match the tenfold
@@ -223,6 +243,7 @@ Partial Public Class Form1_Dashboard
         drawcoordinate.Xmax = drawcoordinate.Xmax * 10
         Draw_initialize(g2, drawcoordinate)
         ReceiveSerialData(g, coordinate, g2, drawcoordinate, myForm.PictureBox1, myBitmap)
+        g2.Dispose()
     End Sub
 
     Sub PlotPoint(ByVal g As Graphics, ByVal x0 As Integer, ByVal y0 As Integer)

@@ -677,6 +677,8 @@ Partial Public Class Form1_Dashboard
                                                  {-1000, 1000},
                                                  {-1000, 1000}
                                         }
+                        ' A device may send fewer than ten values; the missing fields read empty.
+                        ReDim Preserve SplitMessage(Math.Max(num_split, 10))
 
                         LabelSensor1Value.Text = SplitMessage(1)
                         LabelSensor2Value.Text = SplitMessage(2)
@@ -774,6 +776,7 @@ Partial Public Class Form1_Dashboard
                             ' stay within 0..10 to index pencolor.
                             If (num_split = 13) And (flagSensorAutomatic = True) Then
                                 identifysensor_auto(SplitMessage)
+                                pen_temp.Dispose()
                                 pen_temp = New Pen(pencolor(SelectedBox), 3)
                             End If
 
@@ -784,9 +787,9 @@ Partial Public Class Form1_Dashboard
                                 Next
                             End If
                         ElseIf SelectedBox >= 1 Then
-                            ' Short Basic lines take field SelectedBox - 1, capped at the last
-                            ' field. For example, 6 commas with box 9 selected read field 6.
-                            SingleValue = Val(SplitMessage(Math.Min(num_split, SelectedBox - 1)))
+                            ' Short Basic lines take field SelectedBox, capped at the last field.
+                            ' For example, 6 commas with box 9 selected read field 6.
+                            SingleValue = Val(SplitMessage(Math.Min(num_split, SelectedBox)))
                         End If
 
                         LabelSensor2Value.Text = readdata_zenrifen.ServoAngle
@@ -935,7 +938,9 @@ Partial Public Class Form1_Dashboard
                             kolor = MinMax((SingleValue - graphminmax(SelectedBox, 0)) / (graphminmax(SelectedBox, 1) - graphminmax(SelectedBox, 0)), 0, 1)
                         End If
                         'Scaling factor (285 - ending degree - starting degree) 
+                        Dim oldPointer As Image = PictureBoxGaugePointer.Image
                         PictureBoxGaugePointer.Image = RotateImg(bm, PictureBoxGaugeTempValue)
+                        oldPointer.Dispose()
 
                         'Centering the pointer in the gauge
                         PictureBoxGaugePointer.Left = _
@@ -999,7 +1004,7 @@ Partial Public Class Form1_Dashboard
                         x_curr = x0_prev + (TimeSingle - ScopeUserPrevious.offsetx) * ScopeUserPrevious.scx
 
                         'Last y in pixels
-                        y_curr = MinMax(y0_prev - (SingleValue - ScopeUserPrevious.offsety / Val(TextBox1.Text)) * ScopeUserPrevious.scy,
+                        y_curr = MinMax(y0_prev - (SingleValue - ScopeUserPrevious.offsety / Math.Max(Val(TextBox1.Text), 0.1)) * ScopeUserPrevious.scy,
                                         PictureBox2.Height * 0.1, PictureBox2.Height * 0.99)
 
                         'Draw the curve from the latest position to the current (x_curr, y_curr)
@@ -1086,6 +1091,7 @@ Partial Public Class Form1_Dashboard
         flagStop = False 'after game, allow to continue
         ' With no arguments, FileClose closes every file opened with FileOpen.
         FileClose()
+        oFile.Close()
 
         'Close the com port 
         CloseCOMPort()

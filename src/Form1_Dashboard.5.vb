@@ -176,8 +176,8 @@ Partial Public Class Form1_Dashboard
 
         Dim height1 As Double
         ' Color.FromArgb throws for a component outside 0 to 255, so each one goes through MinMax
-        ' with bounds 0 and 254.
-        PictureBox_RGB.BackColor = Color.FromArgb(MinMax(Red, 0, 254), MinMax(Green, 0, 254), MinMax(blue, 0, 254))
+        ' with bounds 0 and 255.
+        PictureBox_RGB.BackColor = Color.FromArgb(MinMax(Red, 0, 255), MinMax(Green, 0, 255), MinMax(blue, 0, 255))
 
         '-----------------------------------------------------------------
         ' Update the bar made of lines
@@ -197,14 +197,20 @@ Partial Public Class Form1_Dashboard
         ' CreateGraphics drawings are not kept, so the next repaint of the box erases them.
         g.Clear(Color.LightPink)
         g.DrawLine(P2, wB, FGC, wB + Red * GG, FGC)
+        g.Dispose()
+        P2.Dispose()
         g = PictureBoxG.CreateGraphics
         g.Clear(Color.GreenYellow)
         P2 = New Pen(Color.Green, CSng(height1))
         g.DrawLine(P2, wB, FGC, wB + Green * GG, FGC)
+        g.Dispose()
+        P2.Dispose()
         g = PictureBoxB.CreateGraphics
         g.Clear(Color.Cyan)
         P2 = New Pen(Color.Blue, CSng(height1))
         g.DrawLine(P2, wB, FGC, wB + blue * GG, FGC)
+        g.Dispose()
+        P2.Dispose()
     End Sub
 
     Public Sub drawtemperature()
@@ -233,7 +239,10 @@ Partial Public Class Form1_Dashboard
         LabelGage.ForeColor = Color.Gray
 
         'Gauge initialization and the arrow - picture box with transparent background.
+        Dim oldPointer As Image = PictureBoxGaugePointer.Image
         PictureBoxGaugePointer.Image = RotateImg(pb, 0)
+        If oldPointer IsNot Nothing Then oldPointer.Dispose()
+        pb.Dispose()
         PictureBoxGaugePointer.Parent = PictureBoxGauge
         PictureBoxGaugePointer.BackColor = Color.Transparent
         ' AutoSize must be set before centring so that Width and Height reflect the pointer image.
@@ -255,6 +264,9 @@ Partial Public Class Form1_Dashboard
 
 
         gg.DrawRectangle(ppt, 1, 1, CInt(PictureBoxBar.Width - 2), CInt(PictureBoxBar.Height - 2))
+        gg.Dispose()
+        ppt.Dispose()
+        bbrush.Dispose()
         ' The shape's parent is its container. Moving that container into PictureBoxBar places the
         ' bar inside the frame.
         RectangleShape2.Parent.Parent = PictureBoxBar
@@ -301,6 +313,7 @@ Partial Public Class Form1_Dashboard
         g = PictureBox_.CreateGraphics
         getinitialdata(P1, PictureBox_)
         Draw_initialize(g, P1)
+        g.Dispose()
     End Sub
 
     Private Sub ButtonHelp_Click(sender As System.Object, e As System.EventArgs) Handles ButtonHelp.Click

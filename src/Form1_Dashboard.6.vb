@@ -176,7 +176,7 @@ Partial Public Class Form1_Dashboard
             LabelLCD.Visible = True
 
             'Automatic Sensors Detection is not applicable for Unknown Unique Devices
-            flagSensorAutomatic = True
+            flagSensorAutomatic = False
             LabelSensorDetectionMode.Text = "Manual"
 
             'Tool Tip for sensor pictoureboxes:
@@ -294,6 +294,7 @@ Partial Public Class Form1_Dashboard
             Dim ScreenBoundsLR As New Coordinatesystem 'create object based on the coordinatesystem structure
             getinitialdata(ScreenBoundsLR, Mycanvas) 'from pixels to coordinates in screenbound
             Draw_initialize(g, ScreenBoundsLR)
+            g.Dispose()
         End If
     End Sub
 

@@ -29,8 +29,10 @@ Public Class Form7_Gauges
 
     Private Sub Form7_Gauges_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Runs on every closing, even one later cancelled by another handler; flag_all_gauges is
-        ' declared outside this class.
+        ' declared outside this class. It also ends Button2's loop, which would go on with the
+        ' form's controls disposed.
         flag_all_gauges = False
+        flag_run = False
     End Sub
 
     Private Sub Form7_Gauges_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -229,7 +231,10 @@ Public Class Form7_Gauges
 
         'Initialize gauge pointer 
         Dim file = My.Resources.pointerR
+        Dim oldPointer As Image = PictureBoxGaugePointer.Image
         PictureBoxGaugePointer.Image = RotateImg(file, Convert.ToSingle(0))   'Load correct rotated pointer image from resource file
+        If oldPointer IsNot Nothing Then oldPointer.Dispose()
+        file.Dispose()
         PictureBoxGaugePointer.Parent = PictureBoxGauge
         PictureBoxGaugePointer.BackColor = Color.Transparent
         ' AutoSize resizes the box to the rotated image, so it must come before the centring
@@ -248,6 +253,9 @@ Public Class Form7_Gauges
             Dim myPen As New Pen(Drawing.Color.Black, 2)                  'pen to draw shape
             Dim palette As New SolidBrush(Color.Green)                    'brush to fill shape
             g.DrawRectangle(myPen, 0, 0, .Width - 1, .Height - 1)
+            g.Dispose()
+            myPen.Dispose()
+            palette.Dispose()
 
         End With
 
@@ -320,7 +328,10 @@ Public Class Form7_Gauges
 
 
         'Update gauge pointer position
+        Dim oldPointer As Image = PictureBoxGaugePointeri(i).Image
         PictureBoxGaugePointeri(i).Image = RotateImg(file, Angle)   'Rotate image
+        oldPointer.Dispose()
+        file.Dispose()
         ' Re-centred after every rotation because AutoSize gives the box the new image's size.
         PictureBoxGaugePointeri(i).Left = (PictureBoxGaugei(i).Width - PictureBoxGaugePointeri(i).Width) / 2   'Set Left
         PictureBoxGaugePointeri(i).Top = (PictureBoxGaugei(i).Height - PictureBoxGaugePointeri(i).Height) / 2   'Set Top

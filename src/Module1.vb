@@ -56,20 +56,26 @@ Module Module1
         pf = bmpimage.PixelFormat
         Dim tempImg As New Bitmap(w, h, pf)
         Dim g As Graphics = Graphics.FromImage(tempImg)
-        g.DrawImageUnscaled(bmpimage, 1, 1)
+        g.DrawImageUnscaled(bmpimage, 0, 0)
         g.Dispose()
         Dim path As New System.Drawing.Drawing2D.GraphicsPath()
         path.AddRectangle(New RectangleF(0.0F, 0.0F, w, h))
         Dim mtrx As New System.Drawing.Drawing2D.Matrix()
 
         If Double.IsNaN(angle) Then
+            path.Dispose()
+            mtrx.Dispose()
             Return tempImg
         ElseIf angle < -360 Or angle > 360 Then
+            path.Dispose()
+            mtrx.Dispose()
             Return tempImg
         End If
 
         mtrx.Rotate(angle)
         Dim rct As System.Drawing.RectangleF = path.GetBounds(mtrx)
+        path.Dispose()
+        mtrx.Dispose()
         ' The canvas grows to the rotated bounds, rounded to whole pixels. A 100x50 image at 90
         ' degrees gives 50x100, and at 45 degrees about 106x106.
         Dim newImg As New Bitmap(Convert.ToInt32(rct.Width), Convert.ToInt32(rct.Height), pf)

@@ -68,6 +68,18 @@ Public Class ModuleTests
                              Assert.Equal(3, Ui.Boxes.Count)
                              Assert.All(Ui.Boxes, Sub(box) Assert.EndsWith("Enter a value between 0.1 and 10", box))
                              Assert.Equal(100.0F, Ui.Sensor(dashboard).scy)
+                             ' A factor still being typed, empty, draws the axes as the least factor does.
+                             Dim axes = Function(factor As String)
+                                            dashboard.TextBox1.Text = factor
+                                            Dim frame As Form1_Dashboard.Coordinatesystem
+                                            dashboard.getinitialdata(frame, dashboard.PictureBox2)
+                                            Using plot As New Bitmap(dashboard.PictureBox2.Width, dashboard.PictureBox2.Height), drawn As New MemoryStream
+                                                dashboard.Draw_initialize(Graphics.FromImage(plot), frame)
+                                                plot.Save(drawn, Imaging.ImageFormat.Png)
+                                                Return drawn.ToArray()
+                                            End Using
+                                        End Function
+                             Assert.Equal(axes("0.1"), axes(""))
                          End Sub)
     End Sub
 

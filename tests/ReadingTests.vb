@@ -90,7 +90,7 @@ Public Class ReadingTests
                              Assert.Empty(Ui.Boxes)
                              Assert.Equal(7, dashboard.Label3.Text.Split(","c).Length)
                              Assert.Equal(dashboard.Label3.Text.Split(","c)(4), dashboard.LabelSensor4Value.Text)
-                             Assert.NotEqual("0%", dashboard.LabelPercentage.Text)
+                             Assert.Equal(Math.Round(Val(dashboard.LabelSensor4Value.Text) / 200 * 100, 1) & "%", dashboard.LabelPercentage.Text)
                          End Sub)
     End Sub
 
@@ -162,6 +162,12 @@ Public Class ReadingTests
                                  Assert.Equal("Sensor #1=", dashboard.LabelSensor1.Text)
                                  Assert.Equal("5", dashboard.LabelSensor1Value.Text)
                                  Assert.False(dashboard.ButtonExpand.Enabled)
+                             End Sub))
+        Ui.WithKit({"5,6,7"}, Sub(kit) Ui.WithDashboard(Sub(dashboard)
+                                 dashboard.cboComPort.Text = Ui.KitPort
+                                 Ui.ReadUntil(dashboard, Function() dashboard.LabelSensor3Value.Text = "7")
+                                 Assert.Equal(1, Ui.Boxes.Count)
+                                 Assert.Equal("", dashboard.LabelSensor4Value.Text)
                              End Sub))
     End Sub
 
