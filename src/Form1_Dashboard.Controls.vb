@@ -167,14 +167,14 @@ Partial Public Class Form1_Dashboard
 
 
     Sub update_picturebox_rgb(ByVal Red As Integer, ByVal Green As Integer, ByVal blue As Integer)
-        Dim FGC As Integer
-        Dim wB As Integer
-        Dim wG As Integer
-        Dim GG As Single
+        Dim BarMiddle As Integer
+        Dim BarLeft As Integer
+        Dim BarLength As Integer
+        Dim PixelsPerUnit As Single
         Dim g As Graphics
-        Dim P2 As Pen
+        Dim BarPen As Pen
 
-        Dim height1 As Double
+        Dim BarThickness As Double
         ' Color.FromArgb throws for a component outside 0 to 255, so each one goes through MinMax
         ' with bounds 0 and 255.
         PictureBox_RGB.BackColor = Color.FromArgb(MinMax(Red, 0, 255), MinMax(Green, 0, 255), MinMax(blue, 0, 255))
@@ -184,33 +184,33 @@ Partial Public Class Form1_Dashboard
         '-----------------------------------------------------------------
 
         g = PictureBoxR.CreateGraphics
-        ' Geometry: 5% left margin and 90% usable length; GG is pixels per colour unit. For a
-        ' width of 200: wB = 10, wG = 180, GG ≈ 0.706, and Red = 255 ends at 190. The lines use
-        ' the raw values, not the bounded ones.
-        wB = CInt(PictureBoxR.Width * 0.05)
-        FGC = CInt(PictureBoxR.Height * 0.5)
-        wG = CInt(PictureBoxR.Width * 0.9)
-        GG = wG / 255
-        height1 = PictureBoxR.Height * 0.6
+        ' Geometry: 5% left margin and 90% usable length. For a width of 200: BarLeft = 10,
+        ' BarLength = 180, PixelsPerUnit ≈ 0.706, and Red = 255 ends at 190. The lines use the raw
+        ' values, not the bounded ones.
+        BarLeft = CInt(PictureBoxR.Width * 0.05)
+        BarMiddle = CInt(PictureBoxR.Height * 0.5)
+        BarLength = CInt(PictureBoxR.Width * 0.9)
+        PixelsPerUnit = BarLength / 255
+        BarThickness = PictureBoxR.Height * 0.6
         ' A pen 60% of the box height, drawn along the vertical middle (50%), makes a filled bar.
-        P2 = New Pen(Color.Red, CSng(height1))
+        BarPen = New Pen(Color.Red, CSng(BarThickness))
         ' CreateGraphics drawings are not kept, so the next repaint of the box erases them.
         g.Clear(Color.LightPink)
-        g.DrawLine(P2, wB, FGC, wB + Red * GG, FGC)
+        g.DrawLine(BarPen, BarLeft, BarMiddle, BarLeft + Red * PixelsPerUnit, BarMiddle)
         g.Dispose()
-        P2.Dispose()
+        BarPen.Dispose()
         g = PictureBoxG.CreateGraphics
         g.Clear(Color.GreenYellow)
-        P2 = New Pen(Color.Green, CSng(height1))
-        g.DrawLine(P2, wB, FGC, wB + Green * GG, FGC)
+        BarPen = New Pen(Color.Green, CSng(BarThickness))
+        g.DrawLine(BarPen, BarLeft, BarMiddle, BarLeft + Green * PixelsPerUnit, BarMiddle)
         g.Dispose()
-        P2.Dispose()
+        BarPen.Dispose()
         g = PictureBoxB.CreateGraphics
         g.Clear(Color.Cyan)
-        P2 = New Pen(Color.Blue, CSng(height1))
-        g.DrawLine(P2, wB, FGC, wB + blue * GG, FGC)
+        BarPen = New Pen(Color.Blue, CSng(BarThickness))
+        g.DrawLine(BarPen, BarLeft, BarMiddle, BarLeft + blue * PixelsPerUnit, BarMiddle)
         g.Dispose()
-        P2.Dispose()
+        BarPen.Dispose()
     End Sub
 
     Public Sub drawtemperature()
@@ -320,16 +320,16 @@ Partial Public Class Form1_Dashboard
         OpenPDFFile(Installed_path & "ZenriFen_manual.pdf")
     End Sub
     ''' <summary>
-    ''' Tries acrobat, then AcroRd32, then the file association. Any options in StringCommandtmp go
+    ''' Tries acrobat, then AcroRd32, then the file association. Any options in StringOptions go
     ''' in front of the path. Only FilePath is checked for existence.
     ''' </summary>
-    Sub OpenPDFFile(ByVal FilePath As String, Optional ByVal StringCommandtmp As String = "")
+    Sub OpenPDFFile(ByVal FilePath As String, Optional ByVal StringOptions As String = "")
         Dim StringCommand As String
 
-        If StringCommandtmp = "" Then
+        If StringOptions = "" Then
             StringCommand = FilePath
         Else
-            StringCommand = StringCommandtmp & "  " & FilePath
+            StringCommand = StringOptions & "  " & FilePath
         End If
 
 
@@ -352,12 +352,12 @@ Partial Public Class Form1_Dashboard
         End If
     End Sub
 
-    Sub OpenExcelFile(ByVal FilePath As String, Optional ByVal StringCommandtmp As String = "")
+    Sub OpenExcelFile(ByVal FilePath As String, Optional ByVal StringOptions As String = "")
 
         If My.Computer.FileSystem.FileExists(FilePath) Then
             Try
                 ' Excel is tried twice before falling back to the file association.
-                ' StringCommandtmp is not used here.
+                ' StringOptions is not used here.
                 System.Diagnostics.Process.Start("Excel", FilePath)
             Catch ex0 As Exception
                 Try
@@ -436,7 +436,7 @@ Partial Public Class Form1_Dashboard
         Form6_MassSpringDamper.Show()
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles ButtonExpand.Click
+    Private Sub ButtonExpand_Click(sender As Object, e As EventArgs) Handles ButtonExpand.Click
         flag_all_gauges = True
         Form7_Gauges.Show()
     End Sub
@@ -482,8 +482,8 @@ Partial Public Class Form1_Dashboard
     Private Sub ButtonReadFile_Click(sender As Object, e As EventArgs) Handles ButtonReadFile.Click
         Dim coordinate As Coordinatesystem
         Dim g As Graphics = FramePlot(coordinate)
-        ReadPlotPoint(g, coordinate)
-        ' ReadPlotPoint returns without reading when the sample file is missing.
+        ReadSampleFile(g, coordinate)
+        ' ReadSampleFile returns without reading when the sample file is missing.
         Form8_Progress.Hide()
     End Sub
 

@@ -171,7 +171,7 @@ Partial Public Class Form1_Dashboard
         End With
     End Sub
 
-    Sub ReadPlotPoint(ByVal g As Graphics, ByVal coordinate As Coordinatesystem)
+    Sub ReadSampleFile(ByVal g As Graphics, ByVal coordinate As Coordinatesystem)
 
         ' Premium is checked first, so it wins when both sensor flags are set.
         If flag_PremiumSensors Then

@@ -41,7 +41,7 @@ Partial Public Class Form1_Dashboard
         Dim oFile As StreamReader
         Dim max_lines_buffered As Integer
         Dim pencolor() As Color
-        Dim kolor As Object
+        Dim ValueRatio As Object
         Dim selectedcolor As Color
         Dim PictureBoxGaugeTempValue As Single
         Dim ScopeUserPrevious As Pointxy = New Pointxy
@@ -59,7 +59,7 @@ Partial Public Class Form1_Dashboard
         Dim y0_prev As Integer = coordinate.y0 'Pixels
         Dim x_curr As Integer
         Dim y_curr As Integer
-        Dim graphpointtemp As Integer
+        Dim axis_offset As Integer
         Dim x0_prev8 As Integer 'Pixels
         Dim y0_prev8 As Integer 'Pixels
         pen_temp = New Pen(Color.Red, 2)
@@ -575,23 +575,23 @@ Partial Public Class Form1_Dashboard
                         ' RadioButton3 is checked, because a checked Boolean converts to -1.
                         ' Math.Max keeps it at 0 or more. For example, RadioButton3 alone gives 2,
                         ' so sensor 4 reads SplitMessage(6).
-                        graphpointtemp = Math.Max((CShort(-RadioButton2.Checked)) * 1 - (CInt(RadioButton3.Checked)) * 2, 0)
+                        axis_offset = Math.Max((CShort(-RadioButton2.Checked)) * 1 - (CInt(RadioButton3.Checked)) * 2, 0)
                         Select Case Sensor.position
                             Case 1
                                 SingleValue = 0
                             Case 2
                                 SingleValue = 0
                             Case 3
-                                SingleValue = CSng(Val(SplitMessage(1 + graphpointtemp)))
+                                SingleValue = CSng(Val(SplitMessage(1 + axis_offset)))
                             Case 4
-                                SingleValue = CSng(Val(SplitMessage(4 + graphpointtemp)))
+                                SingleValue = CSng(Val(SplitMessage(4 + axis_offset)))
                             Case 5
-                                SingleValue = CSng(Val(SplitMessage(7 + graphpointtemp)))
+                                SingleValue = CSng(Val(SplitMessage(7 + axis_offset)))
                             Case 6
                                 ' Sensor 6 is read only while field 10 is positive. Otherwise
                                 ' SingleValue keeps its previous value.
                                 If Val(SplitMessage(10)) > 0 Then
-                                    SingleValue = CSng(Val(SplitMessage(9 + graphpointtemp)))
+                                    SingleValue = CSng(Val(SplitMessage(9 + axis_offset)))
                                 End If
                             Case 7
                                 SingleValue = CSng(Val(SplitMessage(11)))
@@ -606,7 +606,7 @@ Partial Public Class Form1_Dashboard
 
                         ' The gauges window always shows the first axis of each group, whatever
                         ' radio button is checked.
-                        graphpointtemp = 0
+                        axis_offset = 0
 
                         If flag_all_gauges Then
                             For i = 1 To 10
@@ -616,14 +616,14 @@ Partial Public Class Form1_Dashboard
                                     Case 2
                                         TempSingleValue = 0
                                     Case 3
-                                        TempSingleValue = CSng(Val(SplitMessage(1 + graphpointtemp)))
+                                        TempSingleValue = CSng(Val(SplitMessage(1 + axis_offset)))
                                     Case 4
-                                        TempSingleValue = CSng(Val(SplitMessage(4 + graphpointtemp)))
+                                        TempSingleValue = CSng(Val(SplitMessage(4 + axis_offset)))
                                     Case 5
-                                        TempSingleValue = CSng(Val(SplitMessage(7 + graphpointtemp)))
+                                        TempSingleValue = CSng(Val(SplitMessage(7 + axis_offset)))
                                     Case 6
                                         If Val(SplitMessage(10)) > 0 Then
-                                            TempSingleValue = CSng(Val(SplitMessage(9 + graphpointtemp)))
+                                            TempSingleValue = CSng(Val(SplitMessage(9 + axis_offset)))
                                         End If
                                     Case 7
                                         TempSingleValue = CSng(Val(SplitMessage(11)))
@@ -718,7 +718,7 @@ Partial Public Class Form1_Dashboard
                             readdata_zenrifen.Gas = limit_data(SplitMessage(5), graphminmax(5, 0), graphminmax(5, 1))
                         End If
                         If num_split >= 6 Then
-                            readdata_zenrifen.mostion = limit_data(SplitMessage(6), graphminmax(6, 0), graphminmax(6, 1))
+                            readdata_zenrifen.motion = limit_data(SplitMessage(6), graphminmax(6, 0), graphminmax(6, 1))
                         End If
                         If num_split >= 7 Then
                             readdata_zenrifen.IR = Val(SplitMessage(7))
@@ -796,7 +796,7 @@ Partial Public Class Form1_Dashboard
                         LabelSensor3Value.Text = readdata_zenrifen.Moisture
                         LabelSensor4Value.Text = readdata_zenrifen.Ultrasonic
                         LabelSensor5Value.Text = CStr(Math.Round(readdata_zenrifen.Gas, 0))
-                        LabelSensor6Value.Text = CStr(Math.Round(readdata_zenrifen.mostion, 2))
+                        LabelSensor6Value.Text = CStr(Math.Round(readdata_zenrifen.motion, 2))
 
                         ' An IR value of -1 keeps the previous label text.
                         If readdata_zenrifen.IR <> -1 Then
@@ -930,12 +930,12 @@ Partial Public Class Form1_Dashboard
                             ' row 3 (0..180) at 90 gives 142.5 - 5 = 137.5 degrees and a fraction
                             ' of 0.5.
                             PictureBoxGaugeTempValue = MinMax((SingleValue * 285) / graphminmax(SelectedBox, 1), 0, 285) - 5
-                            kolor = MinMax(SingleValue / graphminmax(SelectedBox, 1), 0, 1)
+                            ValueRatio = MinMax(SingleValue / graphminmax(SelectedBox, 1), 0, 1)
                         Else
                             ' With a nonzero minimum, the value is first shifted by that minimum.
                             ' For example, -500..500 at 0 gives 142.5 - 5 = 137.5 degrees.
                             PictureBoxGaugeTempValue = MinMax(((SingleValue - graphminmax(SelectedBox, 0)) * 285) / (graphminmax(SelectedBox, 1) - graphminmax(SelectedBox, 0)), 0, 285) - 5
-                            kolor = MinMax((SingleValue - graphminmax(SelectedBox, 0)) / (graphminmax(SelectedBox, 1) - graphminmax(SelectedBox, 0)), 0, 1)
+                            ValueRatio = MinMax((SingleValue - graphminmax(SelectedBox, 0)) / (graphminmax(SelectedBox, 1) - graphminmax(SelectedBox, 0)), 0, 1)
                         End If
                         'Scaling factor (285 - ending degree - starting degree) 
                         Dim oldPointer As Image = PictureBoxGaugePointer.Image
@@ -952,7 +952,7 @@ Partial Public Class Form1_Dashboard
                                PictureBoxGaugePointer.Height) / 2)
 
                         ' Bar 
-                        Select Case kolor
+                        Select Case ValueRatio
                             ' The fraction bands are: below 16.5% green, below 61% yellow, below
                             ' 83% orange, up to 100% red.
                             Case Is < 0.165
@@ -970,11 +970,11 @@ Partial Public Class Form1_Dashboard
                         ' The bar width is the same 0..1 fraction of the inner width, which is 10
                         ' px narrower than the box.
                         RectangleShape2.Width = (PictureBoxBar.Width - 10) * _
-                             kolor
+                             ValueRatio
 
                         RectangleShape2.FillColor = selectedcolor
 
-                        LabelPercentage.Text = Trim(CStr(Math.Round(kolor * 100, 1))) & "%"
+                        LabelPercentage.Text = Trim(CStr(Math.Round(ValueRatio * 100, 1))) & "%"
 
                         'Graph
                         ScopeUserPrevious.scy = Sensor.scy

@@ -39,7 +39,7 @@ Partial Public Class Form1_Dashboard
         Dim Moisture As Single
         Dim Ultrasonic As Single
         Dim Gas As Single
-        Dim mostion As Single
+        Dim motion As Single
         Dim IR As Single
         Dim light As Integer
         Dim slidervalue As Single
@@ -63,7 +63,7 @@ Partial Public Class Form1_Dashboard
         GroupBox9.Enabled = True
 
         ' Premium is tested before Extended, so Premium wins if both flags are ever true.
-        ' ComboBox1_SelectedIndexChanged only ever sets one of them.
+        ' ComboBoxBasicProPremium_SelectedIndexChanged only ever sets one of them.
         If flag_PremiumSensors = True Then 'Premium sensors =21-30
             'Premium sensors have their own tooltip, so change tooltip when switch basic/pro to premium sensors
             PictureBox_Animation.Image = My.Resources.PremiumAll1
@@ -308,7 +308,7 @@ Partial Public Class Form1_Dashboard
 
     '* This function runs each time a user switch between Basic (1-10), Extended (11-20) and Premium (21-30) Sensors
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxBasicProPremium.SelectedIndexChanged
+    Private Sub ComboBoxBasicProPremium_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxBasicProPremium.SelectedIndexChanged
         '1. set the flags of the selected sensor set
         '2. load name and pictures of the selected sensors
         '3. Add a message "Make sure to upload a new code to Arduino"
@@ -390,11 +390,11 @@ Partial Public Class Form1_Dashboard
         flagStop = True
     End Sub
 
-    Public Sub OpenArduinoFile(Arduino_Filename0 As String)
+    Public Sub OpenArduinoFile(Arduino_Filename As String)
         Dim Arduino_path As Object
         ' Installed_path is joined directly, so it must end with a path separator. "All" gives
         ' <Installed_path>ArduinoCodes\All\All.ino.
-        Arduino_path = Installed_path & "ArduinoCodes\" & Arduino_Filename0 & "\" & Arduino_Filename0 & ".ino"
+        Arduino_path = Installed_path & "ArduinoCodes\" & Arduino_Filename & "\" & Arduino_Filename & ".ino"
         ' A missing file is reported with its full path, so the install location can be checked.
         If Not IO.File.Exists(Arduino_path) Then
             MsgBox("File does not exist!" & vbCr & Arduino_path, MsgBoxStyle.Exclamation, "Error!")

@@ -94,24 +94,24 @@ Partial Public Class Form1_Dashboard
 
 
     Public Sub CreateFormObjects()
-        Dim Win_Pos(,) As Integer
+        Dim Arrow_Pos(,) As Integer
         Dim Pic_Box As PictureBox
 
         '=========== Set up Arrows Mini-Pictures
-        ReDim Win_Pos(10, 1)
+        ReDim Arrow_Pos(10, 1)
         ' Index 0 gets no image, so its arrow stays blank. Arrows 1 to 10 line up with modules 1
         ' to 10.
-        Win_Pos(0, 0) = 0 : Win_Pos(0, 1) = 0
-        Win_Pos(1, 0) = 170 : Win_Pos(1, 1) = 60
-        Win_Pos(2, 0) = 90 : Win_Pos(2, 1) = 80
-        Win_Pos(3, 0) = 70 : Win_Pos(3, 1) = 150
-        Win_Pos(4, 0) = 70 : Win_Pos(4, 1) = 215
-        Win_Pos(5, 0) = 110 : Win_Pos(5, 1) = 255
-        Win_Pos(6, 0) = 180 : Win_Pos(6, 1) = 280
-        Win_Pos(7, 0) = 240 : Win_Pos(7, 1) = 255
-        Win_Pos(8, 0) = 260 : Win_Pos(8, 1) = 210
-        Win_Pos(9, 0) = 260 : Win_Pos(9, 1) = 140
-        Win_Pos(10, 0) = 210 : Win_Pos(10, 1) = 90
+        Arrow_Pos(0, 0) = 0 : Arrow_Pos(0, 1) = 0
+        Arrow_Pos(1, 0) = 170 : Arrow_Pos(1, 1) = 60
+        Arrow_Pos(2, 0) = 90 : Arrow_Pos(2, 1) = 80
+        Arrow_Pos(3, 0) = 70 : Arrow_Pos(3, 1) = 150
+        Arrow_Pos(4, 0) = 70 : Arrow_Pos(4, 1) = 215
+        Arrow_Pos(5, 0) = 110 : Arrow_Pos(5, 1) = 255
+        Arrow_Pos(6, 0) = 180 : Arrow_Pos(6, 1) = 280
+        Arrow_Pos(7, 0) = 240 : Arrow_Pos(7, 1) = 255
+        Arrow_Pos(8, 0) = 260 : Arrow_Pos(8, 1) = 210
+        Arrow_Pos(9, 0) = 260 : Arrow_Pos(9, 1) = 140
+        Arrow_Pos(10, 0) = 210 : Arrow_Pos(10, 1) = 90
 
         For i As Integer = 0 To 10
             Pic_Box = New PictureBox()
@@ -149,11 +149,11 @@ Partial Public Class Form1_Dashboard
                 End Select
                 .AutoSize = True
                 .SizeMode = PictureBoxSizeMode.AutoSize
-                ' Win_Pos holds positions on a 405 x 417 reference image, scaled here to
+                ' Arrow_Pos holds positions on a 405 x 417 reference image, scaled here to
                 ' PictureBox6's real size. For example, x = 170 on an 810-pixel-wide box gives
                 ' 340. The Double result is rounded into the Integer property.
-                .Left = (Win_Pos(i, 0) / 405) * PictureBox6.Width
-                .Top = (Win_Pos(i, 1) / 417) * PictureBox6.Height
+                .Left = (Arrow_Pos(i, 0) / 405) * PictureBox6.Width
+                .Top = (Arrow_Pos(i, 1) / 417) * PictureBox6.Height
                 ' Arrows start hidden.
                 .Visible = False
 

@@ -45,22 +45,20 @@ Public Class Form7_Gauges
     ''' </summary>
     Sub CreateFormObjects()
         'Parameters
-        Dim Dist_X = 70    'distance between 2 Gauges on x axis
-        ' Both distances are used as Top values: 70 for the upper row of five gauges, 430 for the
-        ' lower row.
-        Dim Dist_Y = 430   'distance between 2 Gauges on y axis
+        Dim Top_Row1 = 70    'top of the upper row of five gauges
+        Dim Top_Row2 = 430   'top of the lower row
         'Positions of the Gauges 
-        Dim Gauge_layoutj(,) As Integer = New Integer(,) {{0, 0},
-                                                          {50, Dist_X},
-                                                         {300, Dist_X},
-                                                         {550, Dist_X},
-                                                         {800, Dist_X},
-                                                        {1050, Dist_X},
-                                                         {50, Dist_Y},
-                                                        {300, Dist_Y},
-                                                        {550, Dist_Y},
-                                                        {800, Dist_Y},
-                                                        {1050, Dist_Y}}
+        Dim Gauge_layout(,) As Integer = New Integer(,) {{0, 0},
+                                                          {50, Top_Row1},
+                                                         {300, Top_Row1},
+                                                         {550, Top_Row1},
+                                                         {800, Top_Row1},
+                                                        {1050, Top_Row1},
+                                                         {50, Top_Row2},
+                                                        {300, Top_Row2},
+                                                        {550, Top_Row2},
+                                                        {800, Top_Row2},
+                                                        {1050, Top_Row2}}
         'Define font
         Dim FontGauge_values = New Font("Copperplate Gothic", 12, FontStyle.Bold)
         Dim FontGauge_names = New Font("Copperplate Gothic", 12, FontStyle.Bold)
@@ -71,7 +69,7 @@ Public Class Form7_Gauges
 
         ' UBound of the first dimension is 10, so row 0 of the layout and image 0 of each image
         ' array are never used.
-        For i = 1 To UBound(Gauge_layoutj)
+        For i = 1 To UBound(Gauge_layout)
 
             'Picture box gauge
             Dim Gaugei As New PictureBox              'Dim as new picturebox
@@ -82,8 +80,8 @@ Public Class Form7_Gauges
                 .Parent = GroupBox8
                 .Image = My.Resources.gauge                'Load image from resource file
                 .SizeMode = PictureBoxSizeMode.StretchImage        'Stretch image on background
-                .Left = Gauge_layoutj(i, 0)
-                .Top = Gauge_layoutj(i, 1)
+                .Left = Gauge_layout(i, 0)
+                .Top = Gauge_layout(i, 1)
                 .Width = 200
                 .Height = 200
                 .Visible = True
