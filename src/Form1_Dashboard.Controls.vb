@@ -154,14 +154,11 @@ Partial Public Class Form1_Dashboard
         'Declarations and initializations
         '-----------------------------------------------------------------
         Dim P2 = New Pen(Color.Red, 2)
-        Dim P5(2) As Point
         Dim p3(1) As Point
 
         p3(0) = New Point(sharedpoint.x1, sharedpoint.y1)
         p3(1) = New Point(sharedpoint.x2, sharedpoint.y2)
-        ' P5 now refers to p3, so a single red line is drawn from (x1,y1) to (x2,y2).
-        P5 = p3
-        e.Graphics.DrawLines(P2, P5)
+        e.Graphics.DrawLines(P2, p3)
 
     End Sub
 
@@ -260,21 +257,19 @@ Partial Public Class Form1_Dashboard
 
         gg = PictureBoxBar.CreateGraphics
         ppt = New Pen(Color.Black, 2)
-        Dim bbrush = New SolidBrush(Color.Green)
 
 
-        gg.DrawRectangle(ppt, 1, 1, CInt(PictureBoxBar.Width - 2), CInt(PictureBoxBar.Height - 2))
+        gg.DrawRectangle(ppt, 1, 1, PictureBoxBar.Width - 2, PictureBoxBar.Height - 2)
         gg.Dispose()
         ppt.Dispose()
-        bbrush.Dispose()
         ' The shape's parent is its container. Moving that container into PictureBoxBar places the
         ' bar inside the frame.
         RectangleShape2.Parent.Parent = PictureBoxBar
         RectangleShape2.Left = 5
         RectangleShape2.Top = 5
-        RectangleShape2.Height = CInt(PictureBoxBar.Height - 10)
-        ' Multiplying by 0 starts the bar empty.
-        RectangleShape2.Width = CInt(PictureBoxBar.Height - 10) * 0
+        RectangleShape2.Height = PictureBoxBar.Height - 10
+        ' The bar starts empty.
+        RectangleShape2.Width = 0
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -301,17 +296,13 @@ Partial Public Class Form1_Dashboard
         'Draw/Update the outputs: temperature, RGB bar, gauge needle, bar, and potentiometer
         'Retrieve the initial parameters
         Dim P1 As Coordinatesystem
-        Dim position As Integer
         Dim g As Graphics
-        Dim PictureBox_ As PictureBox
 
         Draw_initialize_Temperature()
         Initialize_Gauge()
 
-        position = Sensor.position
-        PictureBox_ = PictureBox2
-        g = PictureBox_.CreateGraphics
-        getinitialdata(P1, PictureBox_)
+        g = PictureBox2.CreateGraphics
+        getinitialdata(P1, PictureBox2)
         Draw_initialize(g, P1)
         g.Dispose()
     End Sub

@@ -158,16 +158,13 @@ Partial Public Class Form1_Dashboard
         With PictureBoxTemp
             g = .CreateGraphics
             MyPen = New Pen(Color.Black, 2)
-            Dim MyBrush As Brush = New SolidBrush(Color.Green)
             x = 2
             y = 2
             Dim rectWidth As Integer = .Width - 4
             scaleSize = .Height - 4
-            Y_offset = scaleSize * 0.5
             g.DrawRectangle(MyPen, x, y, rectWidth, scaleSize)
             g.Dispose()
             MyPen.Dispose()
-            MyBrush.Dispose()
         End With
     End Sub
 
@@ -196,33 +193,23 @@ Partial Public Class Form1_Dashboard
     ''' Prepares the wide scope copy on Form2_Scope, then reads into the plot g and that copy.
     ''' </summary>
     Sub ReceivePlotData(ByVal g As Graphics, ByVal coordinate As Coordinatesystem)
-        Dim pentem As New Pen(Color.Red, 2)
         Dim pen_back As New Pen(Color.Gray, 1)
         Dim pointdraw(2) As Point
-        Dim x0, y0 As Integer
-        x0 = coordinate.x0
-        y0 = coordinate.y0
         Dim org As Pointxy
-        org.x = x0
-        org.y = y0
         org.scx = 50
-        org.scy = 30
         Dim i As Single
         Dim x_delta, y_delta, Xmax, Ymax As Integer
-        Dim g1 As Graphics
         Dim drawcoordinate As Coordinatesystem
 
         Dim myForm As Form2_Scope
         myForm = My.Forms.Form2_Scope
         With myForm.PictureBox1
-            g1 = myForm.PictureBox1.CreateGraphics
             x_delta = .Width * 0.1
             y_delta = .Height * 0.9
             ' The backing bitmap is ten times the visible width.
             Xmax = .Width * 10
             Ymax = .Height
         End With
-        g1.Dispose()
         Dim myBitmap As Bitmap = New Bitmap(Xmax, Ymax)
         Dim g2 As Graphics = System.Drawing.Graphics.FromImage(myBitmap)
         Dim j As Point() = New Point(1) {New Point(x_delta, y_delta), New Point(x_delta + myForm.PictureBox1.Width * 10, y_delta)}

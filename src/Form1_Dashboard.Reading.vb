@@ -29,17 +29,14 @@ Partial Public Class Form1_Dashboard
         Dim baudRateSerial As Double
         Dim CPen_bar As ShapeContainer
         Dim flagupdate As Boolean
-        Dim flagcolorchange As Boolean = Nothing
+        Dim flagcolorchange As Boolean = False
         Dim bm As Bitmap
         Dim text_return As String
-        Dim selectedarduinoboard As Integer
         Dim graphminmax(,) As Integer
         Dim pen_temp As Pen
-        Dim picturebox1 = PictureBox2
         Dim destinationPoints() As Point
         Dim rnd As Random
         Dim oFile As StreamReader
-        Dim max_lines_buffered As Integer
         Dim pencolor() As Color
         Dim ValueRatio As Object
         Dim selectedcolor As Color
@@ -63,7 +60,6 @@ Partial Public Class Form1_Dashboard
         Dim x0_prev8 As Integer 'Pixels
         Dim y0_prev8 As Integer 'Pixels
         pen_temp = New Pen(Color.Red, 2)
-        destinationPoints = New Point(2) {}
         str1 = ""
         SplitMessageX = ""
         my_save_log_data = ""
@@ -112,8 +108,6 @@ Partial Public Class Form1_Dashboard
                                 {0, 255}
                                }
 
-        'set, in case of readlog mode
-        message = ""
         ' Opening for Output creates or empties the temp file, so the StreamReader below always
         ' gets a path that exists. oFile is only read in log mode.
         If flagreadlog = True Then
@@ -141,7 +135,6 @@ Partial Public Class Form1_Dashboard
 
         VersionSerial = ""
         Version = ""
-        max_lines_buffered = 0
         'bar - pen
 
         CPen_bar = New ShapeContainer
@@ -153,7 +146,7 @@ Partial Public Class Form1_Dashboard
             .Parent = CPen_bar
             .Left = 5
             ' The bar starts empty at the bottom of the box.
-            .Height = (PictureBoxTemp.Height - 11) * 0
+            .Height = 0
             .Top = PictureBoxTemp.Height - 5 - .Height
             .Width = PictureBoxTemp.Width - 11
             .FillStyle = Microsoft.VisualBasic.PowerPacks.FillStyle.Solid
@@ -240,7 +233,7 @@ Partial Public Class Form1_Dashboard
                         ' The firmware is accepted only with the expected version string and the
                         ' exact comma count for this edition: 13 here, 18 for Extended, 15 for
                         ' Basic. Anything else offers an update.
-                        If Not (Version = "1.8.0227" And num_split2 = 13) Then
+                        If Not (Version = BELLATRODashboard.ArduinoFirmware And num_split2 = 13) Then
                             Select Case UpdateArduinoFirmware(Version)
                                 Case MsgBoxResult.Yes
                                     StopDataTransfer()
@@ -260,7 +253,7 @@ Partial Public Class Form1_Dashboard
                         Exit Do
                     ElseIf InStr(SplitMessage2(0), "ZenriFen_Extended") > 0 Then
                         Version = Trim(SplitMessage2(1))
-                        If Not (Version = "1.8.0227" And num_split2 = 18) Then
+                        If Not (Version = BELLATRODashboard.ArduinoFirmware And num_split2 = 18) Then
                             Select Case UpdateArduinoFirmware(Version)
                                 Case MsgBoxResult.Yes
                                     StopDataTransfer()
@@ -278,7 +271,7 @@ Partial Public Class Form1_Dashboard
                         Exit Do
                     ElseIf InStr(SplitMessage2(0), "ZenriFen_Basic") > 0 Then
                         Version = Trim(SplitMessage2(1))
-                        If Not (Version = "1.8.0227" And num_split2 = 15) Then
+                        If Not (Version = BELLATRODashboard.ArduinoFirmware And num_split2 = 15) Then
                             Select Case UpdateArduinoFirmware(Version)
                                 Case MsgBoxResult.Yes
                                     StopDataTransfer()
@@ -380,7 +373,6 @@ Partial Public Class Form1_Dashboard
             Form8_Progress.ProgressBar1.Value = 70
         End If
 
-        selectedarduinoboard = 3
         ' The colours are indexed by SelectedBox 0..10. Index 0 is transparent.
         pencolor = New Color() {Color.Transparent,
                             Color.YellowGreen, Color.Green, Color.Blue, Color.Red,
@@ -582,25 +574,25 @@ Partial Public Class Form1_Dashboard
                             Case 2
                                 SingleValue = 0
                             Case 3
-                                SingleValue = CSng(Val(SplitMessage(1 + axis_offset)))
+                                SingleValue = Val(SplitMessage(1 + axis_offset))
                             Case 4
-                                SingleValue = CSng(Val(SplitMessage(4 + axis_offset)))
+                                SingleValue = Val(SplitMessage(4 + axis_offset))
                             Case 5
-                                SingleValue = CSng(Val(SplitMessage(7 + axis_offset)))
+                                SingleValue = Val(SplitMessage(7 + axis_offset))
                             Case 6
                                 ' Sensor 6 is read only while field 10 is positive. Otherwise
                                 ' SingleValue keeps its previous value.
                                 If Val(SplitMessage(10)) > 0 Then
-                                    SingleValue = CSng(Val(SplitMessage(9 + axis_offset)))
+                                    SingleValue = Val(SplitMessage(9 + axis_offset))
                                 End If
                             Case 7
-                                SingleValue = CSng(Val(SplitMessage(11)))
+                                SingleValue = Val(SplitMessage(11))
                             Case 8
-                                SingleValue = CSng(Val(SplitMessage(12)))
+                                SingleValue = Val(SplitMessage(12))
                             Case 9
-                                SingleValue = CSng(Val(SplitMessage(13)))
+                                SingleValue = Val(SplitMessage(13))
                             Case 10
-                                SingleValue = CSng(Val(SplitMessage(14)))
+                                SingleValue = Val(SplitMessage(14))
                         End Select
                         LabelGage.Text = SingleValue
 
@@ -616,23 +608,23 @@ Partial Public Class Form1_Dashboard
                                     Case 2
                                         TempSingleValue = 0
                                     Case 3
-                                        TempSingleValue = CSng(Val(SplitMessage(1 + axis_offset)))
+                                        TempSingleValue = Val(SplitMessage(1 + axis_offset))
                                     Case 4
-                                        TempSingleValue = CSng(Val(SplitMessage(4 + axis_offset)))
+                                        TempSingleValue = Val(SplitMessage(4 + axis_offset))
                                     Case 5
-                                        TempSingleValue = CSng(Val(SplitMessage(7 + axis_offset)))
+                                        TempSingleValue = Val(SplitMessage(7 + axis_offset))
                                     Case 6
                                         If Val(SplitMessage(10)) > 0 Then
-                                            TempSingleValue = CSng(Val(SplitMessage(9 + axis_offset)))
+                                            TempSingleValue = Val(SplitMessage(9 + axis_offset))
                                         End If
                                     Case 7
-                                        TempSingleValue = CSng(Val(SplitMessage(11)))
+                                        TempSingleValue = Val(SplitMessage(11))
                                     Case 8
-                                        TempSingleValue = CSng(Val(SplitMessage(12)))
+                                        TempSingleValue = Val(SplitMessage(12))
                                     Case 9
-                                        TempSingleValue = CSng(Val(SplitMessage(13)))
+                                        TempSingleValue = Val(SplitMessage(13))
                                     Case 10
-                                        TempSingleValue = CSng(Val(SplitMessage(14)))
+                                        TempSingleValue = Val(SplitMessage(14))
                                 End Select
 
                                 Form7_Gauges.update_gauge(i, TempSingleValue, graphminmax(i, 0), graphminmax(i, 1))

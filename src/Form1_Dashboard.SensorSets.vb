@@ -289,10 +289,9 @@ Partial Public Class Form1_Dashboard
 
             ' Redraws the scope frame right away, so the new scale shows without waiting for the
             ' next measurement.
-            Dim Mycanvas As PictureBox = Me.PictureBox2
-            Dim g As Graphics = Mycanvas.CreateGraphics()
+            Dim g As Graphics = PictureBox2.CreateGraphics()
             Dim ScreenBoundsLR As New Coordinatesystem 'create object based on the coordinatesystem structure
-            getinitialdata(ScreenBoundsLR, Mycanvas) 'from pixels to coordinates in screenbound
+            getinitialdata(ScreenBoundsLR, PictureBox2) 'from pixels to coordinates in screenbound
             Draw_initialize(g, ScreenBoundsLR)
             g.Dispose()
         End If

@@ -66,7 +66,7 @@ Partial Public Class Form1_Dashboard
         LabelNumber.Top = ((PictureBoxCircle.Height - LabelNumber.Height) / 2)
         LabelNumber.Visible = True
 
-        Me.Text = "BELLATRO Dashboard 1.8"
+        Me.Text = "BELLATRO Dashboard " & BELLATRODashboard.version
 
         Initialize_Gauge()
         Initialize_COM_Port()

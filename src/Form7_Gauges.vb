@@ -91,8 +91,6 @@ Public Class Form7_Gauges
             Dim Pointeri As New PictureBox              'Dim as new picturebox
             Me.Controls.Add(Pointeri)
             PictureBoxGaugePointeri.Add(i, Pointeri) 'Add Pointeri to the dictionary
-            With PictureBoxGaugePointeri(i)               'Refer to Pointeri
-            End With
 
             'Pointer value
             Dim LabelCurrent As New Label   'Dim as new Label
@@ -228,11 +226,11 @@ Public Class Form7_Gauges
         LabelGauge.ForeColor = Color.Gray
 
         'Initialize gauge pointer 
-        Dim file = My.Resources.pointerR
+        Dim pointerImage = My.Resources.pointerR
         Dim oldPointer As Image = PictureBoxGaugePointer.Image
-        PictureBoxGaugePointer.Image = RotateImg(file, Convert.ToSingle(0))   'Load correct rotated pointer image from resource file
+        PictureBoxGaugePointer.Image = RotateImg(pointerImage, 0)   'Load correct rotated pointer image from resource file
         If oldPointer IsNot Nothing Then oldPointer.Dispose()
-        file.Dispose()
+        pointerImage.Dispose()
         PictureBoxGaugePointer.Parent = PictureBoxGauge
         PictureBoxGaugePointer.BackColor = Color.Transparent
         ' AutoSize resizes the box to the rotated image, so it must come before the centring
@@ -249,11 +247,9 @@ Public Class Form7_Gauges
             ' border.
             Dim g As Graphics = .CreateGraphics
             Dim myPen As New Pen(Drawing.Color.Black, 2)                  'pen to draw shape
-            Dim palette As New SolidBrush(Color.Green)                    'brush to fill shape
             g.DrawRectangle(myPen, 0, 0, .Width - 1, .Height - 1)
             g.Dispose()
             myPen.Dispose()
-            palette.Dispose()
 
         End With
 
@@ -303,7 +299,7 @@ Public Class Form7_Gauges
         'Assign value to the corresponding gauge
         LabelGaugei(i).Text = gauge_valuei
 
-        Dim file = My.Resources.pointerR
+        Dim pointerImage = My.Resources.pointerR
 
         'Scale to fit available range
         Dim Angle As Integer
@@ -327,9 +323,9 @@ Public Class Form7_Gauges
 
         'Update gauge pointer position
         Dim oldPointer As Image = PictureBoxGaugePointeri(i).Image
-        PictureBoxGaugePointeri(i).Image = RotateImg(file, Angle)   'Rotate image
+        PictureBoxGaugePointeri(i).Image = RotateImg(pointerImage, Angle)   'Rotate image
         oldPointer.Dispose()
-        file.Dispose()
+        pointerImage.Dispose()
         ' Re-centred after every rotation because AutoSize gives the box the new image's size.
         PictureBoxGaugePointeri(i).Left = (PictureBoxGaugei(i).Width - PictureBoxGaugePointeri(i).Width) / 2   'Set Left
         PictureBoxGaugePointeri(i).Top = (PictureBoxGaugei(i).Height - PictureBoxGaugePointeri(i).Height) / 2   'Set Top

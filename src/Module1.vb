@@ -52,8 +52,7 @@ Module Module1
     Public Function RotateImg(ByVal bmpimage As Bitmap, ByVal angle As Single) As Bitmap
         Dim w As Integer = bmpimage.Width
         Dim h As Integer = bmpimage.Height
-        Dim pf As System.Drawing.Imaging.PixelFormat = Drawing.Imaging.PixelFormat.Undefined
-        pf = bmpimage.PixelFormat
+        Dim pf As System.Drawing.Imaging.PixelFormat = bmpimage.PixelFormat
         Dim tempImg As New Bitmap(w, h, pf)
         Dim g As Graphics = Graphics.FromImage(tempImg)
         g.DrawImageUnscaled(bmpimage, 0, 0)
