@@ -27,10 +27,10 @@ Partial Public Class Form1_Dashboard
         Dim Version As String
         Dim VersionSerial As String
         Dim baudRateSerial As Double
-        Dim CPen_bar As ShapeContainer
+        Dim CanvasTemp As ShapeContainer
         Dim flagupdate As Boolean
         Dim flagcolorchange As Boolean = False
-        Dim bm As Bitmap
+        Dim pointerImage As Bitmap
         Dim text_return As String
         Dim graphminmax(,) As Integer
         Dim pen_temp As Pen
@@ -40,11 +40,11 @@ Partial Public Class Form1_Dashboard
         Dim pencolor() As Color
         Dim ValueRatio As Object
         Dim selectedcolor As Color
-        Dim PictureBoxGaugeTempValue As Single
+        Dim GaugeAngle As Single
         Dim ScopeUserPrevious As Pointxy = New Pointxy
         Dim TempSingleValue As Single
         Dim SingleValue As Single
-        Dim RectangleShape13 As RectangleShape
+        Dim RectangleShapeTemp As RectangleShape
         Dim my_save_log_data As String
         Dim SplitMessageX As String
         Dim TimeSingle As Single
@@ -91,7 +91,7 @@ Partial Public Class Form1_Dashboard
 
         'pointer-R'
 
-        bm = My.Resources.pointerR
+        pointerImage = My.Resources.pointerR
 
         ' Rows are sensor box numbers 1 to 10, and row 0 is never a selected box. Column 0 is the
         ' minimum and column 1 the maximum. Each edition replaces this table inside the loop.
@@ -135,15 +135,15 @@ Partial Public Class Form1_Dashboard
 
         VersionSerial = ""
         Version = ""
-        'bar - pen
+        'temperature bar
 
-        CPen_bar = New ShapeContainer
-        CPen_bar.Parent = PictureBoxTemp
+        CanvasTemp = New ShapeContainer
+        CanvasTemp.Parent = PictureBoxTemp
 
-        RectangleShape13 = New RectangleShape
+        RectangleShapeTemp = New RectangleShape
 
-        With RectangleShape13
-            .Parent = CPen_bar
+        With RectangleShapeTemp
+            .Parent = CanvasTemp
             .Left = 5
             ' The bar starts empty at the bottom of the box.
             .Height = 0
@@ -635,7 +635,7 @@ Partial Public Class Form1_Dashboard
                         'PictureBoxTemp
                         readdata_zenrifen.Temperature = Val(SplitMessage(9))
 
-                        With RectangleShape13
+                        With RectangleShapeTemp
                             If readdata_zenrifen.Temperature < 10 Then
                                 .Height = 0
                             Else
@@ -921,17 +921,17 @@ Partial Public Class Form1_Dashboard
                             ' The range maps onto 0..285 degrees, then shifts by -5. For example,
                             ' row 3 (0..180) at 90 gives 142.5 - 5 = 137.5 degrees and a fraction
                             ' of 0.5.
-                            PictureBoxGaugeTempValue = MinMax((SingleValue * 285) / graphminmax(SelectedBox, 1), 0, 285) - 5
+                            GaugeAngle = MinMax((SingleValue * 285) / graphminmax(SelectedBox, 1), 0, 285) - 5
                             ValueRatio = MinMax(SingleValue / graphminmax(SelectedBox, 1), 0, 1)
                         Else
                             ' With a nonzero minimum, the value is first shifted by that minimum.
                             ' For example, -500..500 at 0 gives 142.5 - 5 = 137.5 degrees.
-                            PictureBoxGaugeTempValue = MinMax(((SingleValue - graphminmax(SelectedBox, 0)) * 285) / (graphminmax(SelectedBox, 1) - graphminmax(SelectedBox, 0)), 0, 285) - 5
+                            GaugeAngle = MinMax(((SingleValue - graphminmax(SelectedBox, 0)) * 285) / (graphminmax(SelectedBox, 1) - graphminmax(SelectedBox, 0)), 0, 285) - 5
                             ValueRatio = MinMax((SingleValue - graphminmax(SelectedBox, 0)) / (graphminmax(SelectedBox, 1) - graphminmax(SelectedBox, 0)), 0, 1)
                         End If
                         'Scaling factor (285 - ending degree - starting degree) 
                         Dim oldPointer As Image = PictureBoxGaugePointer.Image
-                        PictureBoxGaugePointer.Image = RotateImg(bm, PictureBoxGaugeTempValue)
+                        PictureBoxGaugePointer.Image = RotateImg(pointerImage, GaugeAngle)
                         oldPointer.Dispose()
 
                         'Centering the pointer in the gauge
