@@ -56,7 +56,6 @@ Partial Public Class Form1_Dashboard
         Dim y2 As Integer
     End Structure
 
-    ' Read location of Installed Path
     Public Sub SwitchBetweenBasicExtended()
         ' Re-enabled on every call, because only the unknown-device branch disables it. Every
         ' other branch leaves the group enabled.
